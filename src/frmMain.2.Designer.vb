@@ -1,0 +1,60 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdNew As System.Windows.Forms.Button
+    Friend WithEvents cmdOpen As System.Windows.Forms.Button
+    Friend WithEvents openFD As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents saveFD As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNewProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpenProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveProgramAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdPrint As System.Windows.Forms.Button
+    Friend WithEvents cmdCalculator As System.Windows.Forms.Button
+    Friend WithEvents cmdStopProgram As System.Windows.Forms.Button
+    Friend WithEvents cmdConnect As System.Windows.Forms.Button
+    Friend WithEvents cmdExit As System.Windows.Forms.Button
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuConnect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDisconnect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCommSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAxis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSelectAxis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDefineAxis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStartProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStopProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUploadProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClearMemory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAutostart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAutostartDisable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAutostartEnable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuChange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuErrorCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuManual As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWebPage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblConnected As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents PrintDialog As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog As System.Windows.Forms.PrintPreviewDialog
+    Public WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents lblCurrentCommand As System.Windows.Forms.Label
+    Friend WithEvents lblBytesUsed As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdInsert As System.Windows.Forms.Button
+
+End Class
