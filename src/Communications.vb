@@ -10,10 +10,10 @@ Module Communications
         Dim I As String
 
         ' Waits up to 0.5 s for the first byte. On timeout it returns "" and sets ErrorMessage.
-        TotalTime = Timer
+        TotalTime = DateAndTime.Timer
         Do While frmMain.SerialPort1.BytesToRead = 0
             Application.DoEvents()
-            If (Timer - TotalTime) > 0.5 Then
+            If (DateAndTime.Timer - TotalTime) > 0.5 Then
                 ReceiveAscii = ""
                 ErrorMessage = "ERROR: There is no data in the serial port!"
                 Exit Function

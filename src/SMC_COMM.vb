@@ -1017,9 +1017,9 @@ End Function
     ''' </summary>
     Public Sub Pause(ByRef x As Single)
         Dim EndTime As Single
-        EndTime = Timer
+        EndTime = DateAndTime.Timer
 
-        Do While Timer - EndTime < x
+        Do While DateAndTime.Timer - EndTime < x
             System.Windows.Forms.Application.DoEvents()
         Loop
     End Sub
