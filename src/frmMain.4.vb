@@ -250,6 +250,7 @@ Partial Public Class frmMain
 
             cbIndivOut.Enabled = True
             cbOutReg.Enabled = True
+            btnSetOutputs.Enabled = True
 
             cbOutput1Status.Enabled = False
             cbOutput2Status.Enabled = False
@@ -468,6 +469,22 @@ Partial Public Class frmMain
             SerialPort1.Write("@" & Axis & "O8=1" & vbCr)
         Else
             SerialPort1.Write("@" & Axis & "O8=0" & vbCr)
+        End If
+    End Sub
+
+    Private Sub cbActiveState_Click(sender As System.Object, e As System.EventArgs) Handles cbActiveState.Click
+        If Not Connected Then
+            NotConnectedMessage()
+            Exit Sub
+        End If
+
+        ' Checked is Active Low (H1) and unchecked Active High (H0), as Verify Parameters shows them.
+        If cbActiveState.CheckState = CheckState.Checked Then
+            SerialPort1.Write("@" & Axis & "H1" & vbCr)
+            cbActiveState.Text = "Active Low"
+        Else
+            SerialPort1.Write("@" & Axis & "H0" & vbCr)
+            cbActiveState.Text = "Active High"
         End If
     End Sub
 

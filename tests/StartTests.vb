@@ -1,10 +1,11 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub StartLoadsSettingsAndAFreshProgram()
+    Public Sub StartLoadsSettingsAFreshProgramAndConnects()
         OnUi(Sub()
                  Assert.True(Main.Visible)
-                 Assert.Equal("The Unit is NOT Connected", Main.lblConnected.Text)
+                 Assert.Equal("The Unit is Connected", Main.lblConnected.Text)
+                 Assert.Equal("Version: SMCIO, Revision: 1.00", Main.lblVersion.Text)
                  Assert.Equal(0, SMC_COMM.dsProgram.Tables("Program").Rows.Count)
                  Assert.EndsWith("temp.mdb", Main.lblCurrentFile.Text)
              End Sub)

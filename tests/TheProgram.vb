@@ -51,6 +51,11 @@ Public Module TheProgram
         End SyncLock
     End Function
 
+    ''' <summary>Clicks a check box or another control the way a user does.</summary>
+    Public Sub UserClick(ByVal Target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
+    End Sub
+
     ''' <summary>An answer that closes a message box with the given button.</summary>
     Public Function Press(ByVal Result As DialogResult) As Action(Of Form)
         Return Sub(Box As Form) Box.DialogResult = Result
@@ -80,8 +85,11 @@ Public Module TheProgram
     Private Sub Start()
         If StartError IsNot Nothing Then Throw New Exception("SingIOwin did not start", StartError)
         If MainForm IsNot Nothing Then Return
-        ' A clean last shutdown, so the start shows no warning box.
+        ' A clean last shutdown, so the start shows no warning box; the unit on the tests' own port.
         SetConfig(5, "1")
+        SetConfig(0, TheUnit.Port)
+        SetConfig(2, "0")
+        StartUnit()
         Dim Ready As New ManualResetEvent(False)
         Dim UiThread As New Thread(
             Sub()
