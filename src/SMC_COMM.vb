@@ -491,9 +491,6 @@ End Function
                 frmCommands.txtComment2.Text = Comment
                 Prog = Command
                 Prog = Right(Prog, Len(Prog) - 1)
-                ' Two leading characters are removed here, against one for ">", before splitting
-                ' at the underscore.
-                Prog = Right(Prog, Len(Prog) - 1)
                 File = Prog.Substring(0, Prog.IndexOf("_"))
                 NewCommand = Prog.Substring(Prog.IndexOf("_") + 1, Len(Prog) - Prog.IndexOf("_") - 1)
                 frmCommands.txtInnerLoopTimesToLoop.Text = NewCommand

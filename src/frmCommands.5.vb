@@ -26,8 +26,8 @@ Partial Public Class frmCommands
                     If txtInput4.Text = "1" Then outputIntByte += 8
                     If txtInput5.Text = "1" Then outputIntByte += 16
                     If txtInput6.Text = "1" Then outputIntByte += 32
-                    If txtInput6.Text = "1" Then outputIntByte += 64
-                    If txtInput6.Text = "1" Then outputIntByte += 128
+                    If txtInput7.Text = "1" Then outputIntByte += 64
+                    If txtInput8.Text = "1" Then outputIntByte += 128
                     SMC_COMM.CommandToAdd = "?" & outputIntByte
                     Me.Close()
                 ElseIf optIfThenBit.Checked = True Then
@@ -202,7 +202,9 @@ Partial Public Class frmCommands
                 If rbNumAngIn.Checked = True Then
                     ' The all-digital choice sends "D4". The other choices send ":" followed by
                     ' the number of analog inputs.
-                    If cbNumAngIn.SelectedItem.Equals("0 Analog / 8 Digital") Then
+                    If cbNumAngIn.SelectedIndex = -1 Then
+                        MsgBox("Pick an Input to Activiate", MsgBoxStyle.Exclamation)
+                    ElseIf cbNumAngIn.SelectedItem.Equals("0 Analog / 8 Digital") Then
                         SMC_COMM.CommandToAdd = "D4"
                         Me.Close()
                     ElseIf cbNumAngIn.SelectedItem.Equals("1 Analog / 7 Digital") Then

@@ -89,22 +89,21 @@ Partial Public Class frmCommands
     End Sub
 
     ''' <summary>
-    ''' There is no Handles clause; this runs only if it is wired up elsewhere. It selects input 5
-    ''' and marks On so the jump-to box can be shown.
+    ''' It selects input 5 and marks On so the jump-to box can be shown.
     ''' </summary>
-    Private Sub tbIn5IntJumpTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbIn5IntJumpTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbIn5IntJumpTo.Click
         rbActivateIn5Int.Checked = True   'Check radio option
         cbIn5IntOn.CheckState = CheckState.Checked    'Check checkbox option
         tbIn5IntJumpTo.Visible = True
     End Sub
 
-    Private Sub tbIn6IntJumpTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbIn6IntJumpTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbIn6IntJumpTo.Click
         rbActivateIn6Int.Checked = True   'Check radio option
         cbIn6IntOn.CheckState = CheckState.Checked    'Check checkbox option
         tbIn6IntJumpTo.Visible = True
     End Sub
 
-    Private Sub tbIn7IntJumpTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbIn7IntJumpTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbIn7IntJumpTo.Click
         rbActivateIn7Int.Checked = True   'Check radio option
         cbIn7IntOn.CheckState = CheckState.Checked    'Check checkbox option
         tbIn7IntJumpTo.Visible = True

@@ -130,7 +130,7 @@ Partial Public Class frmMain
         Dim intMsg As Short
         Dim column As DataGridViewColumn
 
-        TabControl1.SelectedIndex = 3
+        TabControl1.SelectedIndex = 1
         TabControl1.Focus()
 
         If NeedToSave = True Then
@@ -183,7 +183,7 @@ Partial Public Class frmMain
         ' Any failure in the dialog, the connection or the fill lands in errhand below.
         On Error GoTo errhand
 
-        TabControl1.SelectedIndex = 3
+        TabControl1.SelectedIndex = 1
         TabControl1.Focus()
 
         openFD.InitialDirectory = My.Application.Info.DirectoryPath
@@ -258,7 +258,7 @@ errhand:
     Public Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim x As Integer
 
-        TabControl1.SelectedIndex = 3
+        TabControl1.SelectedIndex = 1
         TabControl1.Focus()
 
         ' A program with no rows is never saved.
@@ -293,8 +293,8 @@ errhand:
             conProgram.ConnectionString = dbProvider & dbSource
             conProgram.Open()
 
-            ' The last grid row is never written.
-            For Row = 0 To dgView.Rows.Count - 2 Step 1
+            ' The grid shows no new-record row, so every grid row is written.
+            For Row = 0 To dgView.Rows.Count - 1 Step 1
                 ' The parameters are positional. The five values below must be added in the column
                 ' order of the Main table.
                 SQL = "INSERT INTO Main VALUES (?,?,?,?,?)"
@@ -319,7 +319,7 @@ errhand:
     End Sub
 
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
-        TabControl1.SelectedIndex = 3
+        TabControl1.SelectedIndex = 1
         TabControl1.Focus()
 
         ' Printing needs at least one row.

@@ -178,17 +178,17 @@ Partial Public Class frmMain
 
 
     Private Sub mnuViewProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewProgram.Click
-        ' Tab index 3 is the TP tab. Switch to it before calling the button handler so that the
+        ' Tab index 1 is the program tab. Switch to it before calling the button handler so that the
         ' result is shown on the right tab.
-        TabControl1.SelectedIndex = 3 ' Select the TP tab
+        TabControl1.SelectedIndex = 1 ' Select the program tab
         TabControl1.Focus()
         cmdView_Click(mnuViewProgram, New System.EventArgs())
     End Sub
 
 
     Private Sub mnuUploadProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUploadProgram.Click
-        ' Tab index 3 is the TP tab. Switch to it before the upload handler runs.
-        TabControl1.SelectedIndex = 3 ' Select the TP tab
+        ' Tab index 1 is the program tab. Switch to it before the upload handler runs.
+        TabControl1.SelectedIndex = 1 ' Select the program tab
         TabControl1.Focus()
         cmdUpload_Click(mnuUploadProgram, New System.EventArgs())
     End Sub
@@ -227,29 +227,29 @@ Partial Public Class frmMain
     ' *************  PROGRAM MENU ********************'
 
     Private Sub mnuAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAdd.Click
-        ' Tab index 3 is the TP tab. The edit handlers work on that tab.
-        TabControl1.SelectedIndex = 3 ' Select the TP tab
+        ' Tab index 1 is the program tab. The edit handlers work on that tab.
+        TabControl1.SelectedIndex = 1 ' Select the program tab
         TabControl1.Focus()
         cmdAdd_Click(mnuAdd, New System.EventArgs())
     End Sub
 
 
     Private Sub mnuChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChange.Click
-        TabControl1.SelectedIndex = 3 ' Select the TP tab
+        TabControl1.SelectedIndex = 1 ' Select the program tab
         TabControl1.Focus()
         cmdChange_Click(mnuChange, New System.EventArgs())
     End Sub
 
 
     Private Sub mnuInsert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsert.Click
-        TabControl1.SelectedIndex = 3 ' Select the TP tab
+        TabControl1.SelectedIndex = 1 ' Select the program tab
         TabControl1.Focus()
         cmdInsert_Click(mnuInsert, New System.EventArgs())
     End Sub
 
 
     Private Sub mnuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDelete.Click
-        TabControl1.SelectedIndex = 3 ' Select the TP tab
+        TabControl1.SelectedIndex = 1 ' Select the program tab
         TabControl1.Focus()
         cmdDelete_Click(mnuDelete, New System.EventArgs())
     End Sub

@@ -5,6 +5,7 @@ Public Class InputsOutputsTests
     <Fact>
     Public Sub VerifyParametersReadsTheUnit()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.cbInit()
                  Main.btnVerifyInputs.PerformClick()
                  Dim Boxes = {Main.cbInput1Status, Main.cbInput2Status, Main.cbInput3Status, Main.cbInput4Status,
@@ -20,6 +21,7 @@ Public Class InputsOutputsTests
     Public Sub ActiveStateFollowsTheBox()
         ClearHeard()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.btnVerifyInputs.PerformClick()
                  Assert.Equal("Active High", Main.cbActiveState.Text)
                  UserClick(Main.cbActiveState)
@@ -37,6 +39,7 @@ Public Class InputsOutputsTests
     <Fact>
     Public Sub VerifyOutputsReadsTheOutputRegister()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  SetRegister("165")
                  For Each Box In OutputBoxes()
                      Box.Checked = False
@@ -50,6 +53,7 @@ Public Class InputsOutputsTests
     Public Sub IndividualOutputsAreSetOneByOne()
         ClearHeard()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  SetRegister("0")
                  Main.cbOutReg.Checked = False
                  Main.cbIndivOut.Checked = True
@@ -67,6 +71,7 @@ Public Class InputsOutputsTests
     Public Sub OutputRegisterIsSentOnlyWithAValue()
         ClearHeard()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  SetRegister("")
                  SetRegister("200")
                  Assert.Equal({False, False, False, True, False, False, True, True}, OutputBoxes().Select(Function(Box) Box.Checked).ToArray())
@@ -79,6 +84,7 @@ Public Class InputsOutputsTests
     Public Sub AnalogInputsAreEnabledAndRead()
         ClearHeard()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.btnVerifyInputs.PerformClick()
                  UserClick(Main.cbInput3Ang)
                  Main.btnVerifyInputs.PerformClick()

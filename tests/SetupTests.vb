@@ -4,6 +4,7 @@ Public Class SetupTests
     <Fact>
     Public Sub DisconnectAndConnect()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.mnuDisconnect.PerformClick()
                  Assert.False(SMC_COMM.Connected)
                  Assert.False(Main.SerialPort1.IsOpen)
@@ -18,6 +19,7 @@ Public Class SetupTests
     Public Sub UnitCommandsWhenNotConnectedOnlyShowTheMessage()
         ClearHeard()
         Dim Seen = OnUi(Sub()
+                            Main.TabControl1.SelectedIndex = 0
                             Main.mnuDisconnect.PerformClick()
                             Main.TabControl1.SelectedIndex = 1
                             Main.cmdRun.PerformClick()
@@ -31,6 +33,7 @@ Public Class SetupTests
     <Fact>
     Public Sub ComPortSettingsAreSavedOnOKOnly()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.mnuCommSettings.PerformClick()
                  Dim Settings = WindowsApplication1.My.MyProject.Forms.frmCommSelect
                  Assert.Equal(TheUnit.Port, Settings.txtComport.Text)
@@ -48,6 +51,7 @@ Public Class SetupTests
         Assert.Equal("19200", GetConfig(1))
         Assert.Equal(TheUnit.Port, GetConfig(0))
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.mnuCommSettings.PerformClick()
                  WindowsApplication1.My.MyProject.Forms.frmCommSelect.cbBaudRate.Text = "38400"
                  WindowsApplication1.My.MyProject.Forms.frmCommSelect.cmdOK.PerformClick()
@@ -58,6 +62,7 @@ Public Class SetupTests
     <Fact>
     Public Sub SelectAxisAddressesEveryCommand()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  SelectAxis("7")
                  Assert.Equal("7", SMC_COMM.Axis)
                  Main.btnVerifyInputs.PerformClick()
@@ -68,6 +73,7 @@ Public Class SetupTests
              End Sub)
         Assert.Equal("7", GetConfig(2))
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  SelectAxis("0")
                  Main.btnVerifyInputs.PerformClick()
                  Assert.Equal("Error Code: 0" & vbCr, Main.lblError.Text)
@@ -77,6 +83,7 @@ Public Class SetupTests
     <Fact>
     Public Sub DefineAxisReadsAndChangesTheUnitsId()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.mnuDefineAxis.PerformClick()
                  Dim Define = WindowsApplication1.My.MyProject.Forms.frmAxisDefine
                  Assert.Equal("Current Axis Definition:0" & vbCr, Define.lblCurrentAxis.Text)
@@ -97,9 +104,13 @@ Public Class SetupTests
 
     <Fact>
     Public Sub StopIsSentEvenWhenNotConnected()
-        OnUi(Sub() Main.mnuDisconnect.PerformClick())
+        OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
+                 Main.mnuDisconnect.PerformClick()
+             End Sub)
         ClearHeard()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.cmdStopProgram.PerformClick()
                  Assert.False(Main.SerialPort1.IsOpen)
                  Main.cmdConnect.PerformClick()
@@ -110,6 +121,7 @@ Public Class SetupTests
     <Fact>
     Public Sub ErrorCodeReaderShowsTheUnitsCode()
         OnUi(Sub()
+                 Main.TabControl1.SelectedIndex = 0
                  Main.mnuErrorCode.PerformClick()
                  Dim Reader = WindowsApplication1.My.MyProject.Forms.frmErrorCodes
                  Assert.Equal("Error Code: 0", Reader.lblErrorCode.Text)

@@ -7,14 +7,17 @@ Imports Mono.Data.Sqlite
 ''' Starts SingIOwin once for the whole run, through its own start (My.MyApplication.Main), on a
 ''' thread of its own, and runs each test's steps on that thread, where the program's default
 ''' forms live. frmMain's FormClosed ends the process, so no test closes frmMain. Modal windows
-''' (MsgBox, frmCommands, the file dialogs) are handed in turn to the answers a test gives; a
-''' message box with no answer left is closed with its default button. The text of every message
-''' box is kept in Messages.
+''' are handed in turn to the answers a test gives: message boxes to the next Press answer, other
+''' dialogs (frmCommands, the file and print dialogs) to the next other answer; one with no such
+''' answer next is closed. The text of every message box is kept in Messages.
 ''' </summary>
 Public Module TheProgram
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly Answers As New Queue(Of Action(Of Form))
     Private ReadOnly Handled As New List(Of Form)
+    Private ReadOnly Opening As New List(Of Form)
+    Private ReadOnly Hooked As New List(Of Form)
+    Private ReadOnly Presses As New List(Of Action(Of Form))
     Private MainForm As Form
     Private StartError As Exception
     Private Watch As System.Windows.Forms.Timer
@@ -58,7 +61,9 @@ Public Module TheProgram
 
     ''' <summary>An answer that closes a message box with the given button.</summary>
     Public Function Press(ByVal Result As DialogResult) As Action(Of Form)
-        Return Sub(Box As Form) Box.DialogResult = Result
+        Dim Answer As Action(Of Form) = Sub(Box As Form) Box.DialogResult = Result
+        Presses.Add(Answer)
+        Return Answer
     End Function
 
     Public Sub SetConfig(ByVal Row As Integer, ByVal Value As String)
@@ -119,20 +124,31 @@ Public Module TheProgram
     End Sub
 
     Private Sub AnswerModals()
-        Handled.RemoveAll(Function(Shown) Not Shown.Visible)
         For Each Shown As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Shown.Modal AndAlso Shown.Visible AndAlso Not Handled.Contains(Shown) Then
+                ' A window is answered on the tick after the one that first sees it, once it has loaded.
+                If Not Opening.Contains(Shown) Then
+                    Opening.Add(Shown)
+                    Continue For
+                End If
+                Opening.Remove(Shown)
                 Handled.Add(Shown)
+                ' A dialog shown again at once (the same default form) is a new window to answer.
+                If Not Hooked.Contains(Shown) Then
+                    Hooked.Add(Shown)
+                    AddHandler Shown.VisibleChanged, Sub() If Not Shown.Visible Then Handled.Remove(Shown)
+                End If
                 Dim Reply As Action(Of Form) = Nothing
                 SyncLock Answers
                     Dim Text As FieldInfo = Shown.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                     If Text IsNot Nothing Then Messages.Add(CStr(Text.GetValue(Shown)))
-                    If Answers.Count > 0 Then Reply = Answers.Dequeue()
+                    If Answers.Count > 0 AndAlso Presses.Contains(Answers.Peek()) = (Text IsNot Nothing) Then Reply = Answers.Dequeue()
                 End SyncLock
+                ' Posted, so that the timer is free again for a window the answer itself opens.
                 If Reply IsNot Nothing Then
-                    Reply(Shown)
+                    Shown.BeginInvoke(Sub() Reply(Shown))
                 Else
-                    Shown.Close()
+                    Shown.BeginInvoke(Sub() Shown.Close())
                 End If
             End If
         Next
