@@ -94,8 +94,7 @@ Public Class EditorTests
                           c.cbPullUpDown.SelectedItem = "Active Low"
                       End Sub)
         Make("C5INT", 1, Sub(c)
-                             c.rbActivateIn5Int.Checked = True
-                             c.cbIn5IntOn.Checked = True
+                             UserClick(c.tbIn5IntJumpTo)
                              c.tbIn5IntJumpTo.Text = "INT"
                          End Sub)
         Make("C6", 1, Sub(c)

@@ -27,7 +27,9 @@ Public Class FileTests
                             Assert.Equal(Path, Main.lblCurrentFile.Text)
 
                             ProgramTransferTests.NewProgram()
+                            Main.TabControl1.SelectedIndex = 0
                             Main.cmdOpen.PerformClick()
+                            Assert.Equal(1, Main.TabControl1.SelectedIndex)
                             Assert.Equal(Path, Main.lblCurrentFile.Text)
                         End Sub, ChooseFile(True, Path), ChooseFile(False, Path))
         Assert.Equal({"The program is empty."}, Seen.ToArray())

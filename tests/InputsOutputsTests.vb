@@ -67,11 +67,15 @@ Public Class InputsOutputsTests
         Assert.Contains("@0O2=1", Heard())
     End Sub
 
+    ''' <summary>Also after the individual outputs were in use.</summary>
     <Fact>
     Public Sub OutputRegisterIsSentOnlyWithAValue()
         ClearHeard()
         OnUi(Sub()
                  Main.TabControl1.SelectedIndex = 0
+                 Main.cbOutReg.Checked = False
+                 Main.cbIndivOut.Checked = True
+                 Main.cbIndivOut.Checked = False
                  SetRegister("")
                  SetRegister("200")
                  Assert.Equal({False, False, False, True, False, False, True, True}, OutputBoxes().Select(Function(Box) Box.Checked).ToArray())
