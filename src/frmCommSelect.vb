@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Public Class frmCommSelect
 
     Private Sub frmCommSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -12,7 +11,7 @@ Public Class frmCommSelect
         'Update the configuration data base table
         SMC_COMM.dsConfig.Tables("Config").Rows(0).Item(2) = SMC_COMM.Comport
         SMC_COMM.dsConfig.Tables("Config").Rows(1).Item(2) = SMC_COMM.BaudRate
-        Dim builder As OleDbCommandBuilder = New OleDbCommandBuilder(SMC_COMM.daConfig)
+        Dim builder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(SMC_COMM.daConfig)
         SMC_COMM.daConfig.Update(SMC_COMM.dsConfig, "Config")
         Me.Close()
     End Sub

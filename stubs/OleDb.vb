@@ -2,13 +2,12 @@
 ' had here. These four classes take the place of the framework's System.Data.OleDb classes of the
 ' same names, with only the members the program calls, and hand the work on to SQLite through
 ' Mono.Data.Sqlite. config1.smc, blank.smc and the program files are SQLite databases.
-Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
         Private mConnectionString As String
-        Friend Sqlite As SqliteConnection
+        Friend Sqlite As Mono.Data.Sqlite.SqliteConnection
 
         ''' <summary>
         ''' Takes the Data Source out of the Jet connection string. SQLite does not see MONO_IOMAP,
@@ -27,7 +26,7 @@ Namespace Global.System.Data.OleDb
                         Source = Part.Substring(Part.IndexOf("=") + 1).Trim().Replace("\", "/")
                     End If
                 Next
-                Sqlite = New SqliteConnection("Data Source=" & Source & ";FailIfMissing=True")
+                Sqlite = New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Source & ";FailIfMissing=True")
             End Set
         End Property
 
@@ -41,10 +40,10 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbDataAdapter
-        Friend Sqlite As SqliteDataAdapter
+        Friend Sqlite As Mono.Data.Sqlite.SqliteDataAdapter
 
         Public Sub New(ByVal SelectCommandText As String, ByVal Connection As OleDbConnection)
-            Sqlite = New SqliteDataAdapter(SelectCommandText, Connection.Sqlite)
+            Sqlite = New Mono.Data.Sqlite.SqliteDataAdapter(SelectCommandText, Connection.Sqlite)
         End Sub
 
         Public Function Fill(ByVal DataSet As DataSet, ByVal SrcTable As String) As Integer
@@ -57,19 +56,19 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbCommandBuilder
-        Private Builder As SqliteCommandBuilder
+        Private Builder As Mono.Data.Sqlite.SqliteCommandBuilder
 
         Public Sub New(ByVal Adapter As OleDbDataAdapter)
-            Builder = New SqliteCommandBuilder(Adapter.Sqlite)
+            Builder = New Mono.Data.Sqlite.SqliteCommandBuilder(Adapter.Sqlite)
         End Sub
     End Class
 
     Public Class OleDbCommand
-        Private Command As SqliteCommand
+        Private Command As Mono.Data.Sqlite.SqliteCommand
         Public ReadOnly Parameters As New OleDbParameterCollection
 
         Public Sub New(ByVal CommandText As String, ByVal Connection As OleDbConnection)
-            Command = New SqliteCommand(CommandText, Connection.Sqlite)
+            Command = New Mono.Data.Sqlite.SqliteCommand(CommandText, Connection.Sqlite)
         End Sub
 
         Public Function ExecuteNonQuery() As Integer
@@ -77,7 +76,7 @@ Namespace Global.System.Data.OleDb
             For Each Value As Object In Parameters.Values
                 ' OleDb's "?" parameters are positional: SQLite binds parameters without a name by
                 ' their order.
-                Command.Parameters.Add(New SqliteParameter With {.Value = Value})
+                Command.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = Value})
             Next
             Return Command.ExecuteNonQuery()
         End Function

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports Mono.Data.Sqlite
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
