@@ -38,6 +38,7 @@ Public Class frmCalculator
     Private Sub frmCalculator_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'This program uses the KeyPreview method
 
+        If txtStepsPerRev.Focused Then Exit Sub ' A key typed into Steps Per Rev stays in that box.
         cmdEqual.Focus()
 
         'this code is placed in the form's KeyDown Event

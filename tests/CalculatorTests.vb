@@ -33,4 +33,33 @@ Public Class CalculatorTests
         Assert.Equal({"20", "12", "3", "10", "2000", "2000"}, Readouts.ToArray())
         Assert.Equal({"The Step Per Rev value can not equal 0"}, Seen.ToArray())
     End Sub
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal Name As IntPtr) As IntPtr
+    Private Declare Function XSetInputFocus Lib "libX11.so.6" (ByVal Display As IntPtr, ByVal Window As IntPtr, ByVal RevertTo As Integer, ByVal Time As IntPtr) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal Display As IntPtr) As Integer
+
+    ''' <summary>
+    ''' Keys typed into Steps Per Rev pass the form's key preview and stay in the box. No window
+    ''' manager runs under xvfb-run, so the test gives the calculator the X input focus, as a click
+    ''' on it would.
+    ''' </summary>
+    <Fact>
+    Public Sub StepsPerRevTakesTyping()
+        Dim Readout As String = Nothing
+        OnUi(Sub()
+                 Main.cmdCalculator.PerformClick()
+                 Dim c = WindowsApplication1.My.MyProject.Forms.frmCalculator
+                 Application.DoEvents()
+                 Dim Display As IntPtr = XOpenDisplay(IntPtr.Zero)
+                 XSetInputFocus(Display, c.Handle, 2, IntPtr.Zero)
+                 XCloseDisplay(Display)
+                 c.txtStepsPerRev.Focus()
+                 c.txtStepsPerRev.SelectAll()
+                 SendKeys.SendWait("200")
+                 Press(c, c.cmdCancel, c.cmd5, c.cmd0, c.cmd0, c.cmdPPStoRPS)
+                 Readout = c.txtReadout.Text
+                 Press(c, c.cmdClose)
+             End Sub)
+        Assert.Equal("2.5", Readout)
+    End Sub
 End Class
