@@ -561,8 +561,7 @@ Partial Public Class frmMain
             ' 0 to 4. Each step checks one more of IN1 to IN4, in order. Any other value leaves
             ' the labels and boxes as they were.
             Select Case TempString
-                ' The labels stay DIGITAL in every case. Only the checked boxes change, one per
-                ' step.
+                ' Each step labels one more of IN1 to IN4 ANALOG and checks its box.
                 Case 0 ' IN1-IN4 = |00 (Digital)
                     lblInput1Type.Text = "DIGITAL"
                     lblInput2Type.Text = "DIGITAL"
@@ -573,7 +572,7 @@ Partial Public Class frmMain
                     cbInput3Ang.CheckState = CheckState.Unchecked
                     cbInput4Ang.CheckState = CheckState.Unchecked
                 Case 1 ' IN1-IN4 = |01 (Quadrature)
-                    lblInput1Type.Text = "DIGITAL"
+                    lblInput1Type.Text = "ANALOG"
                     lblInput2Type.Text = "DIGITAL"
                     lblInput3Type.Text = "DIGITAL"
                     lblInput4Type.Text = "DIGITAL"
@@ -582,8 +581,8 @@ Partial Public Class frmMain
                     cbInput3Ang.CheckState = CheckState.Unchecked
                     cbInput4Ang.CheckState = CheckState.Unchecked
                 Case 2 ' IN1-IN4 = |02 (Pulse and Direction, Up/Down or Quadrature with Clock and Direction)
-                    lblInput1Type.Text = "DIGITAL"
-                    lblInput2Type.Text = "DIGITAL"
+                    lblInput1Type.Text = "ANALOG"
+                    lblInput2Type.Text = "ANALOG"
                     lblInput3Type.Text = "DIGITAL"
                     lblInput4Type.Text = "DIGITAL"
                     cbInput1Ang.CheckState = CheckState.Checked
@@ -591,19 +590,19 @@ Partial Public Class frmMain
                     cbInput3Ang.CheckState = CheckState.Unchecked
                     cbInput4Ang.CheckState = CheckState.Unchecked
                 Case 3 ' IN1-IN4 = |03 (External Start and Direction or Step and Direction with Opto-isolated TTL Inputs)
-                    lblInput1Type.Text = "DIGITAL"
-                    lblInput2Type.Text = "DIGITAL"
-                    lblInput3Type.Text = "DIGITAL"
+                    lblInput1Type.Text = "ANALOG"
+                    lblInput2Type.Text = "ANALOG"
+                    lblInput3Type.Text = "ANALOG"
                     lblInput4Type.Text = "DIGITAL"
                     cbInput1Ang.CheckState = CheckState.Checked
                     cbInput2Ang.CheckState = CheckState.Checked
                     cbInput3Ang.CheckState = CheckState.Checked
                     cbInput4Ang.CheckState = CheckState.Unchecked
                 Case 4 ' IN1-IN4 = 1111 (High Speed Interrupt)
-                    lblInput1Type.Text = "DIGITAL"
-                    lblInput2Type.Text = "DIGITAL"
-                    lblInput3Type.Text = "DIGITAL"
-                    lblInput4Type.Text = "DIGITAL"
+                    lblInput1Type.Text = "ANALOG"
+                    lblInput2Type.Text = "ANALOG"
+                    lblInput3Type.Text = "ANALOG"
+                    lblInput4Type.Text = "ANALOG"
                     cbInput1Ang.CheckState = CheckState.Checked
                     cbInput2Ang.CheckState = CheckState.Checked
                     cbInput3Ang.CheckState = CheckState.Checked

@@ -1,4 +1,4 @@
-''' <summary>The Inputs/Outputs tab against the unit stand-in (inputs 201, analog 512, 1023, 0, 300).</summary>
+''' <summary>The Inputs/Outputs tab against the unit stand-in (TheUnit).</summary>
 Public Class InputsOutputsTests
 
     ''' <summary>201 is inputs 8, 7, 4 and 1: the register is decoded bit by bit, highest first.</summary>
@@ -11,9 +11,9 @@ Public Class InputsOutputsTests
                  Dim Boxes = {Main.cbInput1Status, Main.cbInput2Status, Main.cbInput3Status, Main.cbInput4Status,
                               Main.cbInput5Status, Main.cbInput6Status, Main.cbInput7Status, Main.cbInput8Status}
                  Assert.Equal({True, False, False, True, False, False, True, True}, Boxes.Select(Function(Box) Box.Checked).ToArray())
-                 Assert.Equal("DIGITAL", Main.lblInput5Type.Text)
-                 Assert.Equal("User Register 1: 0", Main.lblUR1.Text)
-                 Assert.Equal("Error Code: 0" & vbCr, Main.lblError.Text)
+                 Assert.Equal({"INTERRUPT", "DIGITAL", "INTERRUPT"}, {Main.lblInput5Type.Text, Main.lblInput6Type.Text, Main.lblInput7Type.Text})
+                 Assert.Equal({"User Register 1: 5", "User Register 2: 0", "User Register 3: 1200", "User Register 4: 65535"}, {Main.lblUR1.Text, Main.lblUR2.Text, Main.lblUR3.Text, Main.lblUR4.Text})
+                 Assert.Equal("Error Code: 12" & vbCr, Main.lblError.Text)
              End Sub)
     End Sub
 
@@ -93,6 +93,7 @@ Public Class InputsOutputsTests
                  UserClick(Main.cbInput3Ang)
                  Main.btnVerifyInputs.PerformClick()
                  Assert.Equal({True, True, True, False}, {Main.cbInput1Ang.Checked, Main.cbInput2Ang.Checked, Main.cbInput3Ang.Checked, Main.cbInput4Ang.Checked})
+                 Assert.Equal({"ANALOG", "ANALOG", "ANALOG", "DIGITAL"}, {Main.lblInput1Type.Text, Main.lblInput2Type.Text, Main.lblInput3Type.Text, Main.lblInput4Type.Text})
                  Main.btnReadAngIn1.PerformClick()
                  Main.btnReadAngIn2.PerformClick()
                  Assert.Equal("2.50", Main.lblAngIn1.Text)

@@ -1,7 +1,7 @@
 ''' <summary>Send, View and Upload: programs through the unit stand-in.</summary>
 Public Class ProgramTransferTests
 
-    Private Shared ReadOnly Sample() As String = {"SSTART", "OR0", "C5INT", "O1=1", "W100", "<START_3", ">START_2", "XSTART", "SINT", "O2=1", "=", "Q"}
+    Private Shared ReadOnly Sample() As String = {"SSTART", "OR0", "C5INT", "O1=1", "W100", "<START_3", ">START_2", "XSTART", "SINT", "O2=1", "P3", "=", "Q"}
 
     ''' <summary>Starts a new program of the given rows, through the program's own New and Add_Command.</summary>
     Public Shared Sub NewProgram(ByVal ParamArray Commands() As String)
@@ -40,13 +40,13 @@ Public Class ProgramTransferTests
     Public Sub SendStoresTheProgramWithAddressesForLabels()
         ClearHeard()
         OnUi(Sub()
-                 NewProgram(Sample.Take(11).Concat({"XNOWHERE", "Q"}).ToArray())
+                 NewProgram(Sample.Take(12).Concat({"XNOWHERE", "Q"}).ToArray())
                  Main.cmdSend.PerformClick()
                  Dim Sent = WindowsApplication1.My.MyProject.Forms.frmSend
-                 Assert.Equal({"B0", "OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "O2=1", "=", "XNOWHERE", "Q"}, Sent.ListBox1.Items.Cast(Of String)().ToArray())
+                 Assert.Equal({"B0", "OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "O2=1", "P3", "=", "XNOWHERE", "Q"}, Sent.ListBox1.Items.Cast(Of String)().ToArray())
                  Sent.cmdClose.PerformClick()
              End Sub)
-        Assert.Equal({"@0.", "@0B0", "@0OR0", "@0C532", "@0O1=1", "@0W100", "@0<0_3", "@0>0_2", "@0X0", "@0O2=1", "@0=", "@0XNOWHERE", "@0Q"}, Heard("@0Q").ToArray())
+        Assert.Equal({"@0.", "@0B0", "@0OR0", "@0C532", "@0O1=1", "@0W100", "@0<0_3", "@0>0_2", "@0X0", "@0O2=1", "@0P3", "@0=", "@0XNOWHERE", "@0Q"}, Heard("@0Q").ToArray())
     End Sub
 
     <Fact>
@@ -57,12 +57,15 @@ Public Class ProgramTransferTests
                  WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
                  Main.cmdView.PerformClick()
                  Dim View = WindowsApplication1.My.MyProject.Forms.frmView
-                 Assert.Equal({"OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "O2=1", "=", "Q"}, View.ListBox1.Items.Cast(Of String)().ToArray())
+                 Assert.Equal({"OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "O2=1", "P3", "3", "=", "Q"}, View.ListBox1.Items.Cast(Of String)().ToArray())
                  View.cmdClose.PerformClick()
              End Sub)
     End Sub
 
-    ''' <summary>Upload rebuilds the program, with a label row at each jump target.</summary>
+    ''' <summary>
+    ''' Upload rebuilds the program, with a label row at each jump target. The unit lists a P on two
+    ''' lines, and the row after the P comes back too.
+    ''' </summary>
     <Fact>
     Public Sub UploadBringsTheProgramBackWithLabels()
         OnUi(Sub()
@@ -71,11 +74,11 @@ Public Class ProgramTransferTests
                  WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
                  NewProgram()
                  Main.cmdUpload.PerformClick()
-                 Assert.Equal({"S0", "OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "S32", "O2=1", "=", "Q"}, ProgramRows())
+                 Assert.Equal({"S0", "OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "S32", "O2=1", "P3" & vbCr, "=", "Q"}, ProgramRows())
                  Dim Rows = SMC_COMM.dsProgram.Tables("Program").Rows
                  Assert.Equal("Turning On Interrupt: 5 and Running To Label: 32", Rows(2)(3))
                  Assert.Equal("32", Rows(9)(1))
-                 Assert.Equal("12", Rows(11)(0))
+                 Assert.Equal("13", Rows(12)(0))
                  Assert.True(NeedToSave)
                  NeedToSave = False
              End Sub)

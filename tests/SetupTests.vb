@@ -76,7 +76,7 @@ Public Class SetupTests
                  Main.TabControl1.SelectedIndex = 0
                  SelectAxis("0")
                  Main.btnVerifyInputs.PerformClick()
-                 Assert.Equal("Error Code: 0" & vbCr, Main.lblError.Text)
+                 Assert.Equal("Error Code: 12" & vbCr, Main.lblError.Text)
              End Sub)
     End Sub
 
@@ -91,7 +91,7 @@ Public Class SetupTests
                  Define.cmdOK.PerformClick()
                  SelectAxis("3")
                  Main.btnVerifyInputs.PerformClick()
-                 Assert.Equal("Error Code: 0" & vbCr, Main.lblError.Text)
+                 Assert.Equal("Error Code: 12" & vbCr, Main.lblError.Text)
 
                  Main.mnuDefineAxis.PerformClick()
                  Define = WindowsApplication1.My.MyProject.Forms.frmAxisDefine
@@ -124,7 +124,7 @@ Public Class SetupTests
                  Main.TabControl1.SelectedIndex = 0
                  Main.mnuErrorCode.PerformClick()
                  Dim Reader = WindowsApplication1.My.MyProject.Forms.frmErrorCodes
-                 Assert.Equal("Error Code: 0", Reader.lblErrorCode.Text)
+                 Assert.Equal("Error Code: 12", Reader.lblErrorCode.Text)
                  Reader.cmdClose.PerformClick()
              End Sub)
     End Sub

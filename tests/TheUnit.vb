@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The PCLIO unit stand-in (stubs/pclio), started by the tests on a pseudo-terminal of their own
-''' with inputs 201 and analog readings 512, 1023, 0 and 300. Every command line it receives is
-''' kept, so a test can see what the program sent.
+''' with inputs 201, analog readings 512, 1023, 0 and 300, error code 12, user registers 5, 0, 1200
+''' and 65535, and inputs 5 and 7 as interrupt inputs. Every command line it receives is kept, so
+''' a test can see what the program sent.
 ''' </summary>
 Public Module TheUnit
     Public ReadOnly Port As String = IO.Path.Combine(IO.Path.GetTempPath(), "ttyPCLIO-test-" & Process.GetCurrentProcess().Id)
@@ -9,7 +10,7 @@ Public Module TheUnit
     Private Device As Process
 
     Public Sub StartUnit()
-        Dim Info As New ProcessStartInfo("mono", """" & IO.Path.Combine(Folder, "PclioUnit.exe") & """ --port " & Port & " --inputs 201 --analog 512,1023,0,300")
+        Dim Info As New ProcessStartInfo("mono", """" & IO.Path.Combine(Folder, "PclioUnit.exe") & """ --port " & Port & " --inputs 201 --analog 512,1023,0,300 --error 12 --registers 5,0,1200,65535 --interrupts 5,7")
         Info.UseShellExecute = False
         Info.RedirectStandardOutput = True
         Device = Process.Start(Info)

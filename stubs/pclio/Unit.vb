@@ -2,8 +2,10 @@
 ' makes a pseudo-terminal, publishes its path at the port name it is given and answers the unit's
 ' serial protocol on it from its own state: its id, outputs, user registers, active high/low,
 ' analog inputs enabled, interrupt inputs, autostart, run state, error code and stored program.
-' The inputs and the analog readings are set by the options it is started with:
+' The inputs, the analog readings, the error code, the starting user registers and the interrupt
+' inputs are set by the options it is started with:
 '   PclioUnit.exe [--port /tmp/ttyPCLIO] [--id 0] [--inputs 0-255] [--analog a,b,c,d (0-1023)]
+'                 [--error n] [--registers a,b,c,d] [--interrupts 5,7 (of inputs 5-7)]
 ' It prints each command line it receives. Mono's SerialPort needs libmodemlines.so (LD_PRELOAD)
 ' to open a pseudo-terminal.
 Public Module Unit
@@ -45,6 +47,12 @@ Public Module Unit
                 Case "--id" : Id = Args(i + 1)
                 Case "--inputs" : Inputs = CInt(Args(i + 1))
                 Case "--analog" : Analog = Array.ConvertAll(Args(i + 1).Split(","c), Function(Value) CInt(Value))
+                Case "--error" : ErrorCode = CInt(Args(i + 1))
+                Case "--registers" : UserRegisters = Array.ConvertAll(Args(i + 1).Split(","c), Function(Value) CInt(Value))
+                Case "--interrupts"
+                    For Each Input As String In Args(i + 1).Split(","c)
+                        Interrupts(CInt(Input) - 5) = True
+                    Next
             End Select
         Next
 
@@ -141,8 +149,14 @@ Public Module Unit
                 Program.Clear()
                 Storing = True
             Case Command = "*0"
-                If Program.Count = 0 Then Return "Q" & vbCr
-                Return String.Join(vbCr, Program) & vbCr
+                ' A stored Pn is listed on two lines: the command, then its register number.
+                Dim Listing As New Text.StringBuilder
+                For Each Stored As String In Program
+                    Listing.Append(Stored & vbCr)
+                    If Stored.StartsWith("P") Then Listing.Append(Stored.Substring(1) & vbCr)
+                Next
+                If Program.Count = 0 Then Listing.Append("Q" & vbCr)
+                Return Listing.ToString()
         End Select
         Return Nothing
     End Function
