@@ -13,6 +13,7 @@ Module Communications
         TotalTime = DateAndTime.Timer
         Do While frmMain.SerialPort1.BytesToRead = 0
             Application.DoEvents()
+            If DateAndTime.Timer < TotalTime - 1 Then TotalTime -= 86400 ' Timer went back to 0 at midnight.
             If (DateAndTime.Timer - TotalTime) > 0.5 Then
                 ReceiveAscii = ""
                 ErrorMessage = "ERROR: There is no data in the serial port!"

@@ -216,7 +216,8 @@ End Function
         ' Rows.Count is read again on every pass because inserts grow the table during the loop.
         Do Until v = dsProgram.Tables("Program").Rows.Count
 
-            If Left(dsProgram.Tables("Program").Rows(v)(2), 1) = "C" Then
+            ' A bare "C5" turns the interrupt off and has no label to find.
+            If Left(dsProgram.Tables("Program").Rows(v)(2), 1) = "C" And Len(dsProgram.Tables("Program").Rows(v)(2)) > 2 Then
                 ' This drops the "C" and the interrupt digit. For example, "C5120" gives "120".
                 LabelName = Right(dsProgram.Tables("Program").Rows(v)(2), Len(dsProgram.Tables("Program").Rows(v)(2)) - 2)
                 i = 0
@@ -1017,6 +1018,7 @@ End Function
         EndTime = DateAndTime.Timer
 
         Do While DateAndTime.Timer - EndTime < x
+            If DateAndTime.Timer < EndTime - 1 Then EndTime -= 86400 ' Timer went back to 0 at midnight.
             System.Windows.Forms.Application.DoEvents()
         Loop
     End Sub

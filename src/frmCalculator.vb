@@ -175,10 +175,11 @@ Public Class frmCalculator
                 ' since input is turned off below.
                 ValHolder1 = txtReadout.Text        ' Set First Value Holder
                 txtReadout.Text = Format(0, "0")    ' Set Readout To 0
-            Else
-                ' With an operation already pending, it is applied first and its result becomes
-                ' the new first value, so operators run left to right with no precedence: 2 + 3 X
-                ' 4 = gives 20.
+            ElseIf InputStatus Then
+                ' With an operation already pending and a number typed since, it is applied first
+                ' and its result becomes the new first value, so operators run left to right with
+                ' no precedence: 2 + 3 X 4 = gives 20. A second operator in a row only replaces
+                ' the pending one.
                 CalculateTotals()       ' Calculate Totals
             End If
             ' These names must match the Case labels in CalculateTotals, or the operation is
@@ -196,7 +197,7 @@ Public Class frmCalculator
             If CalcFunc = String.Empty Then
                 ValHolder1 = txtReadout.Text    ' Set First Value Holder
                 txtReadout.Text = Format(0, "0")      ' Set Readout To 0
-            Else
+            ElseIf InputStatus Then
                 CalculateTotals()       ' Calculate Totals
             End If
             CalcFunc = "Subtract"
@@ -212,7 +213,7 @@ Public Class frmCalculator
             If CalcFunc = String.Empty Then
                 ValHolder1 = txtReadout.Text    ' Set First Value Holder
                 txtReadout.Text = Format(0, "0")
-            Else                            ' Set Readout To 0
+            ElseIf InputStatus Then                            ' Set Readout To 0
                 CalculateTotals()       ' Calculate Totals
             End If
             CalcFunc = "Multiply"
@@ -228,7 +229,7 @@ Public Class frmCalculator
             If CalcFunc = String.Empty Then
                 ValHolder1 = txtReadout.Text    ' Set First Value Holder
                 txtReadout.Text = Format(0, "0")
-            Else                            ' Set Readout To 0
+            ElseIf InputStatus Then                            ' Set Readout To 0
                 CalculateTotals()       ' Calculate Totals
             End If
             CalcFunc = "Divide"
@@ -238,12 +239,10 @@ Public Class frmCalculator
     End Sub
 
     Private Sub cmdEqual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEqual.Click
-        ' Both operands are read as Booleans: an empty readout or a ValHolder1 of exactly 0 makes
-        ' Equal do nothing, as at load or after C.
-        If txtReadout.Text.Length AndAlso ValHolder1 Then
+        ' An empty readout or no pending operation makes Equal do nothing, as at load or after C.
+        If txtReadout.Text.Length AndAlso CalcFunc <> String.Empty Then
             CalculateTotals()       ' Calculate Totals
-            ' With no pending operation, a repeated Equal leaves the total as is because no Case
-            ' matches.
+            ' With the operation cleared, a repeated Equal leaves the total as is.
             CalcFunc = String.Empty
             HasDecimal = False  ' Reset Has Decimal Status
         End If
@@ -251,7 +250,7 @@ Public Class frmCalculator
 
     ''' <summary>
     ''' Clears only the readout; ValHolder1 and the pending CalcFunc remain. While it is empty,
-    ''' operators and Equal are ignored.
+    ''' operators, Equal and the conversions are ignored.
     ''' </summary>
     Private Sub cmdCanceEntry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCanceEntry.Click
         ' Clear 2nd Entry (Next Sign)
@@ -271,6 +270,11 @@ Public Class frmCalculator
     End Sub
 
     Private Sub cmdDecimal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDecimal.Click
+        ' With input off (after load, an operator or a result), the point starts a new number, "0.".
+        If InputStatus = False Then
+            txtReadout.Text = String.Empty
+            InputStatus = True
+        End If
         If InputStatus = True Then  ' Only Add Decimals is Input Is On
             If HasDecimal = False Then   ' Allow Only If There Isn´t A Decimal Yet
                 If txtReadout.Text.Length >= 1 Then
@@ -282,6 +286,7 @@ Public Class frmCalculator
                     End If
                 Else                                                     ' If Readout Is Empty, Than Add A 0 In Front Of The Decimal
                     txtReadout.Text = "0."
+                    HasDecimal = True
                 End If
             End If
         End If
@@ -306,9 +311,9 @@ Public Class frmCalculator
 
     Private Sub cmdPPStoRPS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPPStoRPS.Click
         ' PPS To RPS Conversion
-        If txtStepsPerRev.Text = "0" Then 'check if the textbox contains "0"
+        If Val(txtStepsPerRev.Text) = 0 Then 'check if the textbox contains "0"
             MsgBox("The Step Per Rev value can not equal 0")
-        Else
+        ElseIf txtReadout.Text.Length Then
             ' Readout pulses per second divided by steps per revolution, e.g. 2000 / 400 = 5
             ' revolutions per second.
             txtReadout.Text = txtReadout.Text / Val(txtStepsPerRev.Text)
@@ -319,6 +324,7 @@ Public Class frmCalculator
 
     Private Sub cmdRPStoPPS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRPStoPPS.Click
         ' RPS To PPS Conversion
+        If txtReadout.Text.Length = 0 Then Exit Sub
         txtReadout.Text = Val(txtStepsPerRev.Text) * txtReadout.Text
         HasDecimal = False  ' Reset Has Decimal Status
         InputStatus = False ' Turn Calculator Input Off

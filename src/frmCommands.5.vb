@@ -331,18 +331,17 @@ Partial Public Class frmCommands
                         Me.Close()
                     End If
                 ElseIf rbLoadUR1.Checked = True Then
-                    ' An empty box is refused here so that Convert.ToInt32 never receives an empty
-                    ' string.
+                    ' An empty box is refused here; other text that is not a whole number is out of
+                    ' range below.
                     If tbLoadUR1.Text.Length <= 0 Then
                         MsgBox("You must enter a value to load into user register 1", MsgBoxStyle.Exclamation)
                     Else
-                        ' Unlike the Val-based fields, this conversion throws on text that is not
-                        ' an integer. The command carries the text as typed, not the parsed
-                        ' number.
-                        Dim UR1Val As Integer = Convert.ToInt32(tbLoadUR1.Text)
+                        ' Unlike the Val-based fields, only integer text is taken. The command carries
+                        ' the text as typed, not the parsed number.
+                        Dim UR1Val As Integer
                         ' The value must be 0 to 65535. "65535" sends "Z165535", with the register
                         ' number directly before the value.
-                        If UR1Val >= 0 And UR1Val <= 65535 Then
+                        If Integer.TryParse(tbLoadUR1.Text, UR1Val) AndAlso UR1Val >= 0 And UR1Val <= 65535 Then
                             SMC_COMM.CommandToAdd = "Z1" & tbLoadUR1.Text
                         Else
                             MsgBox("Value is out of range", MsgBoxStyle.Exclamation)
@@ -353,8 +352,8 @@ Partial Public Class frmCommands
                     If tbLoadUR2.Text.Length <= 0 Then
                         MsgBox("You must enter a value to load into user register 2", MsgBoxStyle.Exclamation)
                     Else
-                        Dim UR2Val As Integer = Convert.ToInt32(tbLoadUR2.Text)
-                        If UR2Val >= 0 And UR2Val <= 65535 Then
+                        Dim UR2Val As Integer
+                        If Integer.TryParse(tbLoadUR2.Text, UR2Val) AndAlso UR2Val >= 0 And UR2Val <= 65535 Then
                             SMC_COMM.CommandToAdd = "Z2" & tbLoadUR2.Text
                         Else
                             MsgBox("Value is out of range", MsgBoxStyle.Exclamation)
@@ -365,8 +364,8 @@ Partial Public Class frmCommands
                     If tbLoadUR3.Text.Length <= 0 Then
                         MsgBox("You must enter a value to load into user register 3", MsgBoxStyle.Exclamation)
                     Else
-                        Dim UR3Val As Integer = Convert.ToInt32(tbLoadUR3.Text)
-                        If UR3Val >= 0 And UR3Val <= 65535 Then
+                        Dim UR3Val As Integer
+                        If Integer.TryParse(tbLoadUR3.Text, UR3Val) AndAlso UR3Val >= 0 And UR3Val <= 65535 Then
                             SMC_COMM.CommandToAdd = "Z3" & tbLoadUR3.Text
                         Else
                             MsgBox("Value is out of range", MsgBoxStyle.Exclamation)
@@ -377,8 +376,8 @@ Partial Public Class frmCommands
                     If tbLoadUR4.Text.Length <= 0 Then
                         MsgBox("You must enter a value to load into user register 4", MsgBoxStyle.Exclamation)
                     Else
-                        Dim UR4Val As Integer = Convert.ToInt32(tbLoadUR4.Text)
-                        If UR4Val >= 0 And UR4Val <= 65535 Then
+                        Dim UR4Val As Integer
+                        If Integer.TryParse(tbLoadUR4.Text, UR4Val) AndAlso UR4Val >= 0 And UR4Val <= 65535 Then
                             SMC_COMM.CommandToAdd = "Z4" & tbLoadUR4.Text
                         Else
                             MsgBox("Value is out of range", MsgBoxStyle.Exclamation)
@@ -422,10 +421,10 @@ Partial Public Class frmCommands
                     ' Not applies to the comparison before And joins the two tests. Both a
                     ' register and a value are required.
                     If Not cbURGreater.SelectedIndex = -1 And tbURGreater.Text.Length > 0 Then
-                        ' Convert.ToInt32 accepts only integer text. Text with letters, a decimal
-                        ' point or a value beyond Int32 throws instead of giving 0.
-                        Dim URGearterVal As Integer = Convert.ToInt32(tbURGreater.Text)
-                        If URGearterVal >= 0 And URGearterVal <= 65535 Then
+                        ' Only integer text is taken. Text with letters, a decimal point or a value
+                        ' beyond Int32 is out of range instead of giving 0.
+                        Dim URGearterVal As Integer
+                        If Integer.TryParse(tbURGreater.Text, URGearterVal) AndAlso URGearterVal >= 0 And URGearterVal <= 65535 Then
                             ' In Visual Basic, + binds tighter than &, so 4 is added to the chosen
                             ' register number before it is joined. Choice 1 with value 100 gives
                             ' "GR5_100".
@@ -439,8 +438,8 @@ Partial Public Class frmCommands
                     Me.Close()
                 ElseIf rbURLess.Checked = True Then
                     If Not cbURLess.SelectedIndex = -1 And tbURLess.Text.Length > 0 Then
-                        Dim URLessVal As Integer = Convert.ToInt32(tbURLess.Text)
-                        If URLessVal >= 0 And URLessVal <= 65535 Then
+                        Dim URLessVal As Integer
+                        If Integer.TryParse(tbURLess.Text, URLessVal) AndAlso URLessVal >= 0 And URLessVal <= 65535 Then
                             ' Same +4 offset as the greater-than test, so choice 2 with value 7
                             ' gives "LR6_7".
                             SMC_COMM.CommandToAdd = "LR" & cbURLess.SelectedItem + 4 & "_" & tbURLess.Text
@@ -453,8 +452,8 @@ Partial Public Class frmCommands
                     Me.Close()
                 ElseIf rbUREqual.Checked = True Then
                     If Not cbUREqual.SelectedIndex = -1 And tbUREqual.Text.Length > 0 Then
-                        Dim UREqualVal As Integer = Convert.ToInt32(tbUREqual.Text)
-                        If UREqualVal >= 0 And UREqualVal <= 65535 Then
+                        Dim UREqualVal As Integer
+                        If Integer.TryParse(tbUREqual.Text, UREqualVal) AndAlso UREqualVal >= 0 And UREqualVal <= 65535 Then
                             ' Same +4 offset, so choice 3 with value 0 gives "ER7_0".
                             SMC_COMM.CommandToAdd = "ER" & cbUREqual.SelectedItem + 4 & "_" & tbUREqual.Text
                         Else

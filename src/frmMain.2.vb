@@ -105,9 +105,11 @@ Partial Public Class frmMain
         Dim intMsg As Short
         If NeedToSave = True Then
             intMsg = MsgBox("Warning: The current program has not been saved.  Click Yes to to save or No to loose your changes.", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo)
-            ' A result of 6 is Yes. Answering No lets the form close and the changes are lost.
+            ' A result of 6 is Yes. Answering No lets the form close and the changes are lost; a save
+            ' that is cancelled or fails keeps the form open.
             If intMsg = 6 Then
                 Call cmdSave_Click(cmdSave, New EventArgs)
+                e.Cancel = NeedToSave
             End If
         End If
     End Sub
@@ -213,16 +215,18 @@ Partial Public Class frmMain
             End If
         End If
 
-        dsProgram = New DataSet
-        ProgramName = ProgName
-        dbSource = "Data Source = " & ProgramName
+        ' The program in use is replaced only once the file has been read.
+        Dim dsOpened As New DataSet
+        dbSource = "Data Source = " & ProgName
         conProgram.ConnectionString = dbProvider & dbSource
         conProgram.Open()
         SQL = "SELECT * FROM Main"
         daProgram = New OleDbDataAdapter(SQL, conProgram)
 
-        daProgram.Fill(dsProgram, "Program")
+        daProgram.Fill(dsOpened, "Program")
         conProgram.Close()
+        dsProgram = dsOpened
+        ProgramName = ProgName
 
         dgView.DataSource = dsProgram
         dgView.DataMember = "Program"
@@ -244,6 +248,7 @@ Partial Public Class frmMain
         Exit Sub
 
 errhand:
+        conProgram.Close()
         Select Case Err.Number
             Case 70
                 MsgBox("Disk is write protected - cannot open program file", MsgBoxStyle.Exclamation)
@@ -277,9 +282,6 @@ errhand:
             Exit Sub  ' User pressed Cancel button
         End If
 
-        ' This is cleared before any rows are written, so it stays False even if the insert loop
-        ' fails.
-        NeedToSave = False
         ' The blank template is copied over the chosen file first, so the saved file holds only
         ' the rows inserted below. The overwrite prompt above is the only guard against replacing
         ' an existing file.
@@ -309,6 +311,8 @@ errhand:
                 Dim nRowCount As Integer = oCmd.ExecuteNonQuery()
             Next
             conProgram.Close()
+            ' Cleared only once every row is written, so a failed save still counts as unsaved.
+            NeedToSave = False
 
             lblCurrentFile.Text = ProgramName
 
@@ -384,20 +388,20 @@ errhand:
         ' Each page resumes at the first row not yet printed.
         For RowNum = PrintNextRow To dsProgram.Tables("Program").Rows.Count - 1 Step 1
             CurrentX = e.MarginBounds.Left  'Set to applicable left marker, line number
-            ' Columns 0, 2, 3 and 4 are printed. Column 1 is left out.
+            ' Columns 0, 2, 3 and 4 are printed. Column 1 is left out. Null cells print as nothing.
             e.Graphics.DrawString(dsProgram.Tables("Program").Rows(RowNum).Item(0), Font2Reg, Brushes.Black, CurrentX, CurrentY)
-            e.Graphics.DrawString(dsProgram.Tables("Program").Rows(RowNum).Item(2), Font2Reg, Brushes.Black, CurrentX + 45, CurrentY)
-            e.Graphics.DrawString(dsProgram.Tables("Program").Rows(RowNum).Item(3), Font2Reg, Brushes.Black, CurrentX + 200, CurrentY)
-            e.Graphics.DrawString(dsProgram.Tables("Program").Rows(RowNum).Item(4), Font2Reg, Brushes.Black, CurrentX + 500, CurrentY)
+            e.Graphics.DrawString(Convert.ToString(dsProgram.Tables("Program").Rows(RowNum).Item(2)), Font2Reg, Brushes.Black, CurrentX + 45, CurrentY)
+            e.Graphics.DrawString(Convert.ToString(dsProgram.Tables("Program").Rows(RowNum).Item(3)), Font2Reg, Brushes.Black, CurrentX + 200, CurrentY)
+            e.Graphics.DrawString(Convert.ToString(dsProgram.Tables("Program").Rows(RowNum).Item(4)), Font2Reg, Brushes.Black, CurrentX + 500, CurrentY)
             CurrentY = CurrentY + RowMovement
             ' Break before the next row would cross the bottom margin. With RowMovement 17 and a
             ' bottom bound of 1000, a row drawn at 970 moves CurrentY to 987, and 987 + 17 > 1000
             ' ends the page.
             If CurrentY + RowMovement > e.MarginBounds.Bottom Then
                 PrintNextRow = RowNum + 1
-                ' More pages are requested only while rows remain. PrintPage then runs again and
-                ' resumes at PrintNextRow.
-                e.HasMorePages = PrintNextRow <= dsProgram.Tables("Program").Rows.Count - 1
+                ' Another page is requested, for the rows that remain or else for the bytes-used text.
+                ' PrintPage then runs again and resumes at PrintNextRow.
+                e.HasMorePages = True
                 Exit Sub
             End If
         Next

@@ -301,15 +301,14 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If tbOuputReg.Text.Length > 0 Then
-            ' CInt throws on text that is not a number and rounds fractions half to even, so "2.5"
-            ' becomes 2.
+        If IsNumeric(tbOuputReg.Text) Then
+            ' CInt rounds fractions half to even, so "2.5" becomes 2, and 2 is what is sent.
             VAROUT = CInt(tbOuputReg.Text)
         End If
-        ' An empty text box leaves VAROUT at 0, so the length test is what keeps an empty OR
-        ' command from being sent.
-        If VAROUT >= 0 And VAROUT <= 255 And tbOuputReg.Text.Length > 0 Then
-            SerialPort1.Write("@" & Axis & "OR" & tbOuputReg.Text & vbCr)
+        ' An empty text box, or text that is not a number, leaves VAROUT at 0, so the IsNumeric
+        ' test is what keeps such an OR command from being sent.
+        If VAROUT >= 0 And VAROUT <= 255 And IsNumeric(tbOuputReg.Text) Then
+            SerialPort1.Write("@" & Axis & "OR" & VAROUT & vbCr)
 
             ' Bits are taken from the top down. For example, 200 checks output 8 (leaving 72),
             ' then output 7 (leaving 8), then output 4 (leaving 0), and unchecks the rest. Setting

@@ -12,7 +12,8 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' Takes the Data Source out of the Jet connection string. SQLite does not see MONO_IOMAP,
         ''' so the backslashes of the program's paths are turned into slashes here, and a missing
-        ''' file is an error rather than a new, empty database.
+        ''' file is an error rather than a new, empty database. As with OLE DB, an open connection
+        ''' keeps its string.
         ''' </summary>
         Public Property ConnectionString() As String
             Get
@@ -20,6 +21,7 @@ Namespace Global.System.Data.OleDb
             End Get
             Set(ByVal value As String)
                 Dim Source As String = ""
+                If Sqlite IsNot Nothing AndAlso Sqlite.State = ConnectionState.Open Then Throw New InvalidOperationException("The connection string cannot be changed while the connection is open.")
                 mConnectionString = value
                 For Each Part As String In value.Split(";"c)
                     If Part.Split("="c)(0).Trim().ToLower() = "data source" Then

@@ -28,9 +28,22 @@ Public Class CalculatorTests
                             c.txtStepsPerRev.Text = "0"
                             Press(c, c.cmdPPStoRPS)
                             Readouts.Add(c.txtReadout.Text)
+                            ' A first operand of 0; a second operator in a row; a number that starts
+                            ' with the point; a second point after CE; conversions of an empty readout.
+                            Press(c, c.cmdCancel, c.cmdSubtract, c.cmd5, c.cmdEqual)
+                            Readouts.Add(c.txtReadout.Text)
+                            Press(c, c.cmdCancel, c.cmd5, c.cmdMultiply, c.cmdAdd, c.cmd3, c.cmdEqual)
+                            Readouts.Add(c.txtReadout.Text)
+                            Press(c, c.cmdCancel, c.cmdDecimal, c.cmd5, c.cmdMultiply, c.cmd2, c.cmdEqual)
+                            Readouts.Add(c.txtReadout.Text)
+                            Press(c, c.cmdCancel, c.cmd1, c.cmdCanceEntry, c.cmdDecimal, c.cmdDecimal, c.cmd5)
+                            Readouts.Add(c.txtReadout.Text)
+                            c.txtStepsPerRev.Text = "200"
+                            Press(c, c.cmdCanceEntry, c.cmdPPStoRPS, c.cmdRPStoPPS)
+                            Readouts.Add(c.txtReadout.Text)
                             Press(c, c.cmdClose)
                         End Sub)
-        Assert.Equal({"20", "12", "3", "10", "2000", "2000"}, Readouts.ToArray())
+        Assert.Equal({"20", "12", "3", "10", "2000", "2000", "-5", "8", "1", "0.5", ""}, Readouts.ToArray())
         Assert.Equal({"The Step Per Rev value can not equal 0"}, Seen.ToArray())
     End Sub
 

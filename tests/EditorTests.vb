@@ -184,7 +184,7 @@ Public Class EditorTests
                          End Sub
         Dim Seen = OnUi(Sub()
                             ProgramTransferTests.NewProgram()
-                            For Each Attempt As Integer In Enumerable.Range(1, 4)
+                            For Each Attempt As Integer In Enumerable.Range(1, 6)
                                 Main.cmdAdd.PerformClick()
                             Next
                             Assert.Empty(ProgramTransferTests.ProgramRows())
@@ -198,8 +198,17 @@ Public Class EditorTests
                                       c.txtInnerLoopLineNumber.Text = "A" : c.txtInnerLoopTimesToLoop.Text = "300"
                                   End Sub),
                         Refuse(1, Sub(c) c.optLabel.Checked = True),
-                        Refuse(2, Sub(c) c.rbNumAngIn.Checked = True))
-        Assert.Equal({"Wait time out of range.", "Number of times to loop out of range.", "No Label Present.", "Pick an Input to Activiate"}, Seen.ToArray())
+                        Refuse(2, Sub(c) c.rbNumAngIn.Checked = True),
+                        Refuse(2, Sub(c)
+                                      c.rbLoadUR1.Checked = True
+                                      c.tbLoadUR1.Text = "1.5"
+                                  End Sub),
+                        Refuse(2, Sub(c)
+                                      c.rbURGreater.Checked = True
+                                      c.cbURGreater.SelectedItem = "1" : c.tbURGreater.Text = "ten"
+                                  End Sub))
+        Assert.Equal({"Wait time out of range.", "Number of times to loop out of range.", "No Label Present.", "Pick an Input to Activiate",
+                      "Value is out of range", "Value is out of range"}, Seen.ToArray())
     End Sub
 
     ''' <summary>Change fills the dialog back from the row's command.</summary>

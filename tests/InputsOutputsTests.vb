@@ -67,7 +67,7 @@ Public Class InputsOutputsTests
         Assert.Contains("@0O2=1", Heard())
     End Sub
 
-    ''' <summary>Also after the individual outputs were in use.</summary>
+    ''' <summary>Also after the individual outputs were in use; text that is not a number is not sent.</summary>
     <Fact>
     Public Sub OutputRegisterIsSentOnlyWithAValue()
         ClearHeard()
@@ -77,6 +77,7 @@ Public Class InputsOutputsTests
                  Main.cbIndivOut.Checked = True
                  Main.cbIndivOut.Checked = False
                  SetRegister("")
+                 SetRegister("abc")
                  SetRegister("200")
                  Assert.Equal({False, False, False, True, False, False, True, True}, OutputBoxes().Select(Function(Box) Box.Checked).ToArray())
              End Sub)

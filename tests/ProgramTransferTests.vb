@@ -64,24 +64,32 @@ Public Class ProgramTransferTests
 
     ''' <summary>
     ''' Upload rebuilds the program, with a label row at each jump target. The unit lists a P on two
-    ''' lines, and the row after the P comes back too.
+    ''' lines, and the row after the P comes back too. An interrupt turned off has no jump to check.
     ''' </summary>
     <Fact>
     Public Sub UploadBringsTheProgramBackWithLabels()
-        OnUi(Sub()
-                 NewProgram(Sample)
-                 Main.cmdSend.PerformClick()
-                 WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
-                 NewProgram()
-                 Main.cmdUpload.PerformClick()
-                 Assert.Equal({"S0", "OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "S32", "O2=1", "P3" & vbCr, "=", "Q"}, ProgramRows())
-                 Dim Rows = SMC_COMM.dsProgram.Tables("Program").Rows
-                 Assert.Equal("Turning On Interrupt: 5 and Running To Label: 32", Rows(2)(3))
-                 Assert.Equal("32", Rows(9)(1))
-                 Assert.Equal("13", Rows(12)(0))
-                 Assert.True(NeedToSave)
-                 NeedToSave = False
-             End Sub)
+        Dim Seen = OnUi(Sub()
+                            NewProgram(Sample)
+                            Main.cmdSend.PerformClick()
+                            WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
+                            NewProgram()
+                            Main.cmdUpload.PerformClick()
+                            Assert.Equal({"S0", "OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "S32", "O2=1", "P3" & vbCr, "=", "Q"}, ProgramRows())
+                            Dim Rows = SMC_COMM.dsProgram.Tables("Program").Rows
+                            Assert.Equal("Turning On Interrupt: 5 and Running To Label: 32", Rows(2)(3))
+                            Assert.Equal("32", Rows(9)(1))
+                            Assert.Equal("13", Rows(12)(0))
+                            Assert.True(NeedToSave)
+
+                            NewProgram("C6", "Q")
+                            Main.cmdSend.PerformClick()
+                            WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
+                            NewProgram()
+                            Main.cmdUpload.PerformClick()
+                            Assert.Equal({"C6", "Q"}, ProgramRows())
+                            NeedToSave = False
+                        End Sub)
+        Assert.Empty(Seen)
     End Sub
 
     <Fact>
