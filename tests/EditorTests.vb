@@ -201,11 +201,11 @@ Public Class EditorTests
                         Refuse(2, Sub(c) c.rbNumAngIn.Checked = True),
                         Refuse(2, Sub(c)
                                       c.rbLoadUR1.Checked = True
-                                      c.tbLoadUR1.Text = "1.5"
+                                      c.tbLoadUR1.Text = "99999999999"
                                   End Sub),
                         Refuse(2, Sub(c)
                                       c.rbURGreater.Checked = True
-                                      c.cbURGreater.SelectedItem = "1" : c.tbURGreater.Text = "ten"
+                                      c.cbURGreater.SelectedItem = "1" : c.tbURGreater.Text = "1.5"
                                   End Sub))
         Assert.Equal({"Wait time out of range.", "Number of times to loop out of range.", "No Label Present.", "Pick an Input to Activiate",
                       "Value is out of range", "Value is out of range"}, Seen.ToArray())
