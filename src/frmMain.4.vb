@@ -302,8 +302,9 @@ Partial Public Class frmMain
         End If
 
         If IsNumeric(tbOuputReg.Text) Then
-            ' CInt rounds fractions half to even, so "2.5" becomes 2, and 2 is what is sent.
-            VAROUT = CInt(tbOuputReg.Text)
+            ' Fractions round half to even, so "2.5" becomes 2, and 2 is what is sent; a number too
+            ' large for an Integer is out of range below.
+            VAROUT = Math.Round(CDbl(tbOuputReg.Text))
         End If
         ' An empty text box, or text that is not a number, leaves VAROUT at 0, so the IsNumeric
         ' test is what keeps such an OR command from being sent.

@@ -67,7 +67,7 @@ Public Class InputsOutputsTests
         Assert.Contains("@0O2=1", Heard())
     End Sub
 
-    ''' <summary>Also after the individual outputs were in use; text that is not a number is not sent.</summary>
+    ''' <summary>Also after the individual outputs were in use; text that is not a number, or too large a number, is not sent.</summary>
     <Fact>
     Public Sub OutputRegisterIsSentOnlyWithAValue()
         ClearHeard()
@@ -78,6 +78,7 @@ Public Class InputsOutputsTests
                  Main.cbIndivOut.Checked = False
                  SetRegister("")
                  SetRegister("abc")
+                 SetRegister("99999999999")
                  SetRegister("200")
                  Assert.Equal({False, False, False, True, False, False, True, True}, OutputBoxes().Select(Function(Box) Box.Checked).ToArray())
              End Sub)
