@@ -18,13 +18,14 @@ Public Class FileTests
         Dim NotAProgram As String = IO.Path.Combine(IO.Path.GetTempPath(), "settings-" & Guid.NewGuid().ToString("N") & ".mdb")
         IO.File.Copy(IO.Path.Combine(Folder, "config1.smc"), NotAProgram)
         Dim Saved() As String = Nothing
+        Dim Listing = Function() SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow)().Select(Function(Row) String.Join("|", Row.ItemArray)).ToArray()
         Dim Seen = OnUi(Sub()
                             ProgramTransferTests.NewProgram()
                             Main.cmdSave.PerformClick()
                             ProgramTransferTests.NewProgram("SSTART", "O1=1", "W100", "XSTART", "Q")
                             SMC_COMM.dsProgram.Tables("Program").Rows(1)(4) = "lamp on"
                             NeedToSave = True
-                            Saved = SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow)().Select(Function(Row) String.Join("|", Row.ItemArray)).ToArray()
+                            Saved = Listing()
                             Main.mnuSaveProgramAs.PerformClick()
                             Assert.False(NeedToSave)
                             Assert.Equal(Path, Main.lblCurrentFile.Text)
@@ -36,14 +37,14 @@ Public Class FileTests
                             Assert.Equal(Path, Main.lblCurrentFile.Text)
 
                             Main.cmdOpen.PerformClick()
-                            Assert.Equal(Saved, SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow)().Select(Function(Row) String.Join("|", Row.ItemArray)).ToArray())
+                            Assert.Equal(Saved, Listing())
                             Assert.Equal(Path, SMC_COMM.ProgramName)
                             Main.cmdOpen.PerformClick()
                         End Sub, ChooseFile(True, Path), ChooseFile(False, Path), ChooseFile(False, NotAProgram), ChooseFile(False, Path))
         Assert.Equal("The program is empty.", Seen(0))
         Assert.StartsWith("Open program file error: ", Seen(1))
         Assert.Equal(2, Seen.Count)
-        OnUi(Sub() Assert.Equal(Saved, SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow)().Select(Function(Row) String.Join("|", Row.ItemArray)).ToArray()))
+        OnUi(Sub() Assert.Equal(Saved, Listing()))
     End Sub
 
     ''' <summary>

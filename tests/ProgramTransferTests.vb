@@ -14,6 +14,13 @@ Public Class ProgramTransferTests
         Main.TabControl1.SelectedIndex = 1
     End Sub
 
+    ''' <summary>Starts a new program of the given rows and sends it to the unit.</summary>
+    Private Shared Sub SendProgram(ByVal ParamArray Commands() As String)
+        NewProgram(Commands)
+        Main.cmdSend.PerformClick()
+        WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
+    End Sub
+
     Public Shared Function ProgramRows() As String()
         Return SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow)().Select(Function(Row) CStr(Row(2))).ToArray()
     End Function
@@ -52,9 +59,7 @@ Public Class ProgramTransferTests
     <Fact>
     Public Sub ViewListsTheProgramInTheUnit()
         OnUi(Sub()
-                 NewProgram(Sample)
-                 Main.cmdSend.PerformClick()
-                 WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
+                 SendProgram(Sample)
                  Main.cmdView.PerformClick()
                  Dim View = WindowsApplication1.My.MyProject.Forms.frmView
                  Assert.Equal({"OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "O2=1", "P3", "3", "=", "Q"}, View.ListBox1.Items.Cast(Of String)().ToArray())
@@ -69,9 +74,7 @@ Public Class ProgramTransferTests
     <Fact>
     Public Sub UploadBringsTheProgramBackWithLabels()
         Dim Seen = OnUi(Sub()
-                            NewProgram(Sample)
-                            Main.cmdSend.PerformClick()
-                            WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
+                            SendProgram(Sample)
                             NewProgram()
                             Main.cmdUpload.PerformClick()
                             Assert.Equal({"S0", "OR0", "C532", "O1=1", "W100", "<0_3", ">0_2", "X0", "S32", "O2=1", "P3" & vbCr, "=", "Q"}, ProgramRows())
@@ -81,9 +84,7 @@ Public Class ProgramTransferTests
                             Assert.Equal("13", Rows(12)(0))
                             Assert.True(NeedToSave)
 
-                            NewProgram("C6", "Q")
-                            Main.cmdSend.PerformClick()
-                            WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
+                            SendProgram("C6", "Q")
                             NewProgram()
                             Main.cmdUpload.PerformClick()
                             Assert.Equal({"C6", "Q"}, ProgramRows())
@@ -95,9 +96,7 @@ Public Class ProgramTransferTests
     <Fact>
     Public Sub ClearMemoryLeavesOnlyQ()
         OnUi(Sub()
-                 NewProgram(Sample)
-                 Main.cmdSend.PerformClick()
-                 WindowsApplication1.My.MyProject.Forms.frmSend.cmdClose.PerformClick()
+                 SendProgram(Sample)
                  Main.mnuClearMemory.PerformClick()
                  Main.cmdView.PerformClick()
                  Dim View = WindowsApplication1.My.MyProject.Forms.frmView
