@@ -393,7 +393,6 @@ Partial Public Class frmMain
 
 
         Dim TempString As String ' Temporary variable used to clean up received data.
-        Dim TempValue As Single ' Pause time for pause subroutine
 
         ' The check uses the Connected flag, not SerialPort1.IsOpen.
         If SMC_COMM.Connected = False Then ' Make sure the comm port is open
@@ -416,8 +415,7 @@ Partial Public Class frmMain
             ' After each query, wait 0.05 s (50 ms) so the reply is in the buffer before
             ' ReceiveAscii reads it. Each query in this sub relies on the same write, pause, read
             ' sequence.
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             ' Val keeps only the leading number of the reply, and text or an empty reply gives 0.
             ' The result goes back into a String, so later tests convert it again with CDbl.
@@ -435,8 +433,7 @@ Partial Public Class frmMain
 
             ' Check the type of Input 6
             SerialPort1.Write("@" & SMC_COMM.Axis & "VI6" & vbCr) ' Verify current settings of Input 6
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             TempString = Val(TempString)
 
@@ -450,8 +447,7 @@ Partial Public Class frmMain
 
             ' Check the type of Input 7
             SerialPort1.Write("@" & SMC_COMM.Axis & "VI7" & vbCr) ' Verify current settings of Input 7
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             TempString = Val(TempString)
 
@@ -465,8 +461,7 @@ Partial Public Class frmMain
 
             ' Check the status of Input 8
             SerialPort1.Write("@" & SMC_COMM.Axis & "IR" & vbCr) ' Verify current settings of 8 inputs
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii() ' Get string data from the solenoid triggered 28 bit value
             TempString = Val(TempString)
 
@@ -534,8 +529,7 @@ Partial Public Class frmMain
 
             ' Check for ACTIVE LOW INPUTS
             SerialPort1.Write("@" & SMC_COMM.Axis & "VH" & vbCr) ' Verify current settings of 8 inputs (Inputs 1-8 ACTIVE HIGH?)
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             TempString = Val(TempString)
 
@@ -552,8 +546,7 @@ Partial Public Class frmMain
 
             ' Verify current settings of inputs 1-4
             SerialPort1.Write("@" & SMC_COMM.Axis & "VA" & vbCr)
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             TempString = Val(TempString)
 
@@ -614,8 +607,7 @@ Partial Public Class frmMain
             ' ************** User Registers ******************
             ' Verify the stored value in User Register 1
             SerialPort1.Write("@" & SMC_COMM.Axis & "VZ1" & vbCr)
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             TempString = Val(TempString)
             ' The register value is shown after Val, so a reply with no number shows 0.
@@ -623,24 +615,21 @@ Partial Public Class frmMain
 
             ' Verify the stored value in User Register 2
             SerialPort1.Write("@" & SMC_COMM.Axis & "VZ2" & vbCr)
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             TempString = Val(TempString)
             lblUR2.Text = "User Register 2: " & TempString
 
             ' Verify the stored value in User Register 3
             SerialPort1.Write("@" & SMC_COMM.Axis & "VZ3" & vbCr)
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             TempString = Val(TempString)
             lblUR3.Text = "User Register 3: " & TempString
 
             ' Verify the stored value in User Register 4
             SerialPort1.Write("@" & SMC_COMM.Axis & "VZ4" & vbCr)
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii()
             TempString = Val(TempString)
             lblUR4.Text = "User Register 4: " & TempString
@@ -648,8 +637,7 @@ Partial Public Class frmMain
             ' Verify the current error code.
             TempString = ""
             SerialPort1.Write("@" & SMC_COMM.Axis & "!" & vbCr)
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii() ' Get string data from the error code
             ' The error reply is not passed through Val, so the raw text the unit returns is shown
             ' as is.
@@ -669,7 +657,6 @@ Partial Public Class frmMain
         ' Verify current outputs
 
         Dim TempString As String ' Temporary variable recvieved from the serial device
-        Dim TempValue As Single ' Pause time for pause subroutine
 
         If SMC_COMM.Connected = False Then ' Make sure the comm port is open
             NotConnectedMessage()
@@ -684,8 +671,7 @@ Partial Public Class frmMain
             If BufferHasData() = True Then ReceiveAscii() ' Execute this once to dump anything hanging in the Tx buffer.
 
             SerialPort1.Write("@" & SMC_COMM.Axis & "VO" & vbCr) ' Verify current output settings
-            TempValue = 0.05 ' Pause time is in seconds
-            SMC_COMM.Pause(TempValue) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
+            SMC_COMM.Pause(0.05!) ' Call subroutine that pauses begins SMC's Communication monitor time-out (Tmo = xx) and then wait the designated period.
             TempString = ReceiveAscii() ' Get string data from the solenoid triggered 28 bit value
             TempString = Val(TempString)
 
@@ -767,9 +753,7 @@ Partial Public Class frmMain
             MsgBox("The program is empty.", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf SMC_COMM.CodeOKToSend = False Then ' Determined in the ViewAlpha program
-            ' The 2046 figure appears only in this message. The actual decision comes from
-            ' SMC_COMM.CodeOKToSend, so keep the two in step.
-            MsgBox("The program size exceeds available memory.  The program cannot be sent until total memory usage is reduced to " & 2046 & " bytes or less.", MsgBoxStyle.Critical)
+            MsgBox("The program size exceeds available memory.  The program cannot be sent until total memory usage is reduced to " & SMC_COMM.MemorySize & " bytes or less.", MsgBoxStyle.Critical)
         Else
             ' Stop the unit before the send form opens. The transfer itself is done by frmSend.
             SerialPort1.Write("@" & SMC_COMM.Axis & "." & vbCr) ' Send a STOP command to the unit.

@@ -2,17 +2,17 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdUpload_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdUpload.Click
-        Dim sWidth As Short
+        Dim intMsg As Short
 
         If Not Connected Then
             NotConnectedMessage()
             Exit Sub
         End If
         If NeedToSave Then
-            ' MsgBox returns 6 for Yes. Yes saves and leaves without uploading, so the upload must
-            ' be started again. No carries on, and the unsaved edits are replaced.
-            sWidth = MsgBox("Warning: The current program has not been saved." & Chr(13) + "Click Yes to to save or No to loose your changes.", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, Nothing)
-            If sWidth = 6 Then
+            ' Yes saves and leaves without uploading, so the upload must be started again. No
+            ' carries on, and the unsaved edits are replaced.
+            intMsg = MsgBox("Warning: The current program has not been saved." & Chr(13) + "Click Yes to to save or No to loose your changes.", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, Nothing)
+            If intMsg = MsgBoxResult.Yes Then
                 cmdSave_Click(cmdUpload, New System.EventArgs)
                 Exit Sub
             End If
@@ -157,7 +157,7 @@ Partial Public Class frmMain
 
     Private Sub cmdDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Dim Row As DataGridViewRow
-        Dim NewRow As DataRow
+        Dim RowToDelete As DataRow
         Dim SelectedRow As Short
 
         If dsProgram.Tables("Program").Rows.Count = 0 Then
@@ -172,9 +172,9 @@ Partial Public Class frmMain
             Next Row
             ' The grid index is used as the table index here too. SelectedRow is a Short, so an
             ' index above 32767 overflows.
-            NewRow = dsProgram.Tables("Program").Rows.Item(SelectedRow)
+            RowToDelete = dsProgram.Tables("Program").Rows.Item(SelectedRow)
             ' Rows.Remove takes the row out of the table rather than marking it Deleted.
-            dsProgram.Tables("Program").Rows.Remove(NewRow)
+            dsProgram.Tables("Program").Rows.Remove(RowToDelete)
             ' UpdateAddress runs after every add, insert and delete, but not after a change.
             UpdateAddress()
             NeedToSave = True

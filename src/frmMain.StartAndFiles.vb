@@ -105,9 +105,9 @@ Partial Public Class frmMain
         Dim intMsg As Short
         If NeedToSave = True Then
             intMsg = MsgBox("Warning: The current program has not been saved.  Click Yes to to save or No to loose your changes.", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo)
-            ' A result of 6 is Yes. Answering No lets the form close and the changes are lost; a save
-            ' that is cancelled or fails keeps the form open.
-            If intMsg = 6 Then
+            ' Answering No lets the form close and the changes are lost; a save that is cancelled or
+            ' fails keeps the form open.
+            If intMsg = MsgBoxResult.Yes Then
                 Call cmdSave_Click(cmdSave, New EventArgs)
                 e.Cancel = NeedToSave
             End If
@@ -138,7 +138,7 @@ Partial Public Class frmMain
         If NeedToSave = True Then
             intMsg = MsgBox("Warning: The current program has not been saved.  Click Yes to to save or No to loose your changes.", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo)
             ' After saving, the new program is not created. The user must click New again.
-            If intMsg = 6 Then
+            If intMsg = MsgBoxResult.Yes Then
                 Call cmdSave_Click(cmdNew, New EventArgs)
                 Exit Sub
             End If
@@ -209,7 +209,7 @@ Partial Public Class frmMain
         If NeedToSave = True Then
             intMsg = MsgBox("Warning: The current program has not been saved.  Click Yes to to save or No to loose your changes.", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo)
             ' After saving, the chosen file is not opened. The user must open it again.
-            If intMsg = 6 Then
+            If intMsg = MsgBoxResult.Yes Then
                 Call cmdSave_Click(cmdOpen, New EventArgs)
                 Exit Sub
             End If
@@ -261,8 +261,6 @@ errhand:
     End Sub
 
     Public Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        Dim x As Integer
-
         TabControl1.SelectedIndex = 1
         TabControl1.Focus()
 
@@ -276,9 +274,7 @@ errhand:
         saveFD.OverwritePrompt = True
         saveFD.Filter = "Program Files (*.mdb)|*.mdb"
         saveFD.FileName = ProgramName
-        x = saveFD.ShowDialog
-        ' A result of 2 is DialogResult.Cancel.
-        If x = 2 Then
+        If saveFD.ShowDialog = Windows.Forms.DialogResult.Cancel Then
             Exit Sub  ' User pressed Cancel button
         End If
 
@@ -308,7 +304,7 @@ errhand:
                 oCmd.Parameters.AddWithValue("?", Convert.ToString(dgView.Rows(Row).Cells(2).Value))
                 oCmd.Parameters.AddWithValue("?", Convert.ToString(dgView.Rows(Row).Cells(3).Value))
                 oCmd.Parameters.AddWithValue("?", Convert.ToString(dgView.Rows(Row).Cells(4).Value))
-                Dim nRowCount As Integer = oCmd.ExecuteNonQuery()
+                oCmd.ExecuteNonQuery()
             Next
             conProgram.Close()
             ' Cleared only once every row is written, so a failed save still counts as unsaved.
@@ -342,10 +338,7 @@ errhand:
         PrintNextRow = 0
 
         'Display the printer dialog and print if user selects print button
-        Dim x As Integer     'Flag register to check if user selected Ok or Cancel
-        x = PrintDialog.ShowDialog
-        ' A result of 2 is DialogResult.Cancel.
-        If x = 2 Then
+        If PrintDialog.ShowDialog = Windows.Forms.DialogResult.Cancel Then
             Exit Sub    'User pressed Cancel button
         End If
 
