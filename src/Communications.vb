@@ -6,15 +6,14 @@ Module Communications
         'that all the data has been read into the buffer.
 
         Dim StoreBytes1, StoreBytes2 As Short
-        Dim TotalTime As Single
-        Dim I As String
+        Dim StartTime As Single
 
         ' Waits up to 0.5 s for the first byte. On timeout it returns "" and sets ErrorMessage.
-        TotalTime = DateAndTime.Timer
+        StartTime = DateAndTime.Timer
         Do While frmMain.SerialPort1.BytesToRead = 0
             Application.DoEvents()
-            If DateAndTime.Timer < TotalTime - 1 Then TotalTime -= 86400 ' Timer went back to 0 at midnight.
-            If (DateAndTime.Timer - TotalTime) > 0.5 Then
+            If DateAndTime.Timer < StartTime - 1 Then StartTime -= 86400 ' Timer went back to 0 at midnight.
+            If (DateAndTime.Timer - StartTime) > 0.5 Then
                 ReceiveAscii = ""
                 ErrorMessage = "ERROR: There is no data in the serial port!"
                 Exit Function
@@ -31,9 +30,7 @@ Module Communications
             StoreBytes2 = frmMain.SerialPort1.BytesToRead
         Loop
 
-        I = frmMain.SerialPort1.ReadExisting()
-
-        Return I
+        Return frmMain.SerialPort1.ReadExisting()
 
     End Function
 

@@ -118,13 +118,12 @@ End Function
         ' 1000 lines would index past it and throw.
         Dim ProgramLine(1000) As String
         Dim Counter As Short
-        Dim Value, i As Short
-        Dim v, Location, j As Short
+        Dim Position, i As Short
+        Dim v, LineCount, j As Short
         Dim LabelName As String
         Dim ProgLen As Integer
-        Dim x As Single
-        Dim str As String
-        Dim tmp As Short
+        Dim Reply As String
+        Dim LineIndex As Short
 
         LabelName = ""
         frmMain.MouseHourglass()
@@ -136,67 +135,66 @@ End Function
         End If
         frmMain.SerialPort1.Write("@" & Axis & "*0" & vbCr)
         ' The reply is read once, after a fixed wait of DefaultTimeout (0.5 s).
-        x = DefaultTimeout
-        Pause(x)
+        Pause(DefaultTimeout)
 
-        str = ReceiveAscii()
+        Reply = ReceiveAscii()
 
-        Location = 0
-        Value = 1
+        LineCount = 0
+        Position = 1
 
         ' Get the program level
         Counter = 1
-        ' The reply is split at each carriage return until a "Q" is reached. Value restarts at 1
-        ' for each line because str is cut after every split. The "Q" itself is never stored.
+        ' The reply is split at each carriage return until a "Q" is reached. Position restarts at
+        ' 1 for each line because Reply is cut after every split. The "Q" itself is never stored.
         Do
-            If Mid(str, Value, 1) = "Q" Then
+            If Mid(Reply, Position, 1) = "Q" Then
                 Exit Do
-            ElseIf Mid(str, Value, 1) = vbCr Then
-                ProgramLine(Counter) = Mid(str, 1, Value - 1)
-                Location += 1
-                str = Mid(str, Value + 1)
+            ElseIf Mid(Reply, Position, 1) = vbCr Then
+                ProgramLine(Counter) = Mid(Reply, 1, Position - 1)
+                LineCount += 1
+                Reply = Mid(Reply, Position + 1)
                 Counter += 1
-                Value = 0
+                Position = 0
             End If
-            Value += 1
+            Position += 1
             ' A line of 50 or more characters with no carriage return, or a reply with no "Q" (an
             ' empty one included), ends parsing here with the error. Lines already split off are
             ' still added below.
-            If Value > 50 Then
+            If Position > 50 Then
                 MsgBox("There is an error reading the program. Please check the program and fix the error.", MsgBoxStyle.Critical)
                 Exit Do
             End If
         Loop
-        ' tmp is changed inside the loop to skip the line after an "N"+"G" pair or after a "P".
-        ' The next pass then starts past the skipped line.
-        For tmp = 1 To Location
-            If Left(ProgramLine(tmp), 1) = "N" Then
+        ' LineIndex is changed inside the loop to skip the line after an "N"+"G" pair or after a
+        ' "P". The next pass then starts past the skipped line.
+        For LineIndex = 1 To LineCount
+            If Left(ProgramLine(LineIndex), 1) = "N" Then
                 ' Past the last stored line the array entry is Nothing, which never equals "G". A
                 ' trailing "N" therefore stays on its own.
-                If ProgramLine(tmp + 1) = "G" Then
-                    CommandToAdd = ProgramLine(tmp) & vbCr & "@" & Axis & "G"
-                    tmp += 1
+                If ProgramLine(LineIndex + 1) = "G" Then
+                    CommandToAdd = ProgramLine(LineIndex) & vbCr & "@" & Axis & "G"
+                    LineIndex += 1
                 Else
-                    CommandToAdd = ProgramLine(tmp)
+                    CommandToAdd = ProgramLine(LineIndex)
                 End If
-            ElseIf Left(ProgramLine(tmp), 1) = "c" Then
-                ProgLen = Len(ProgramLine(tmp))
-                CommandToAdd = "C" & Mid(ProgramLine(tmp), 2, ProgLen) & vbCr
-            ElseIf Left(ProgramLine(tmp), 1) = "P" Then
-                CommandToAdd = ProgramLine(tmp) & vbCr
+            ElseIf Left(ProgramLine(LineIndex), 1) = "c" Then
+                ProgLen = Len(ProgramLine(LineIndex))
+                CommandToAdd = "C" & Mid(ProgramLine(LineIndex), 2, ProgLen) & vbCr
+            ElseIf Left(ProgramLine(LineIndex), 1) = "P" Then
+                CommandToAdd = ProgramLine(LineIndex) & vbCr
                 ' The line that follows a "P" is always dropped, whatever it holds.
-                tmp += 1
-            ElseIf Left(ProgramLine(tmp), 1) = "m" Then
+                LineIndex += 1
+            ElseIf Left(ProgramLine(LineIndex), 1) = "m" Then
                 CommandToAdd = "M"
-            ElseIf Left(ProgramLine(tmp), 1) = "n" Then
-                If ProgramLine(tmp + 1) = "G" Then
+            ElseIf Left(ProgramLine(LineIndex), 1) = "n" Then
+                If ProgramLine(LineIndex + 1) = "G" Then
                     CommandToAdd = "N" & vbCr & "@" & Axis & "G"
-                    tmp += 1
+                    LineIndex += 1
                 Else
                     CommandToAdd = "N"
                 End If
             Else
-                CommandToAdd = ProgramLine(tmp)
+                CommandToAdd = ProgramLine(LineIndex)
 
             End If
             Add_Command(CommandToAdd, "")
@@ -359,11 +357,8 @@ End Function
     ''' SelectedRow (a 0-based table index).
     ''' </summary>
     Public Sub Change_Command(ByVal Command As String, ByVal Comment As String, ByVal SelectedRow As Short)
-        Dim NewCommand, Prog, File As String
+        Dim LoopText, TimesToLoop, LoopLabel As String
 
-        NewCommand = ""
-        Prog = ""
-        File = ""
         Select Case Left(Command, 1)
             Case "H"
                 frmCommands.TabControl1.SelectedIndex = 0
@@ -478,24 +473,22 @@ End Function
             Case ">"
                 frmCommands.TabControl1.SelectedIndex = 1
                 frmCommands.txtComment2.Text = Comment
-                Prog = Command
-                Prog = Right(Prog, Len(Prog) - 1)
-                ' ">40_3" gives File "40" and NewCommand "3". A command with no underscore makes
-                ' IndexOf return -1, and Substring then throws.
-                File = Prog.Substring(0, Prog.IndexOf("_"))
-                NewCommand = Prog.Substring(Prog.IndexOf("_") + 1, Len(Prog) - Prog.IndexOf("_") - 1)
-                frmCommands.txtOuterLoopTimesToLoop.Text = NewCommand
-                frmCommands.txtOuterLoopLineNumber.Text = File
+                LoopText = Right(Command, Len(Command) - 1)
+                ' ">40_3" gives LoopLabel "40" and TimesToLoop "3". A command with no underscore
+                ' makes IndexOf return -1, and Substring then throws.
+                LoopLabel = LoopText.Substring(0, LoopText.IndexOf("_"))
+                TimesToLoop = LoopText.Substring(LoopText.IndexOf("_") + 1, Len(LoopText) - LoopText.IndexOf("_") - 1)
+                frmCommands.txtOuterLoopTimesToLoop.Text = TimesToLoop
+                frmCommands.txtOuterLoopLineNumber.Text = LoopLabel
                 frmCommands.optOuterLoop.Checked = True
             Case "<"
                 frmCommands.TabControl1.SelectedIndex = 1
                 frmCommands.txtComment2.Text = Comment
-                Prog = Command
-                Prog = Right(Prog, Len(Prog) - 1)
-                File = Prog.Substring(0, Prog.IndexOf("_"))
-                NewCommand = Prog.Substring(Prog.IndexOf("_") + 1, Len(Prog) - Prog.IndexOf("_") - 1)
-                frmCommands.txtInnerLoopTimesToLoop.Text = NewCommand
-                frmCommands.txtInnerLoopLineNumber.Text = File
+                LoopText = Right(Command, Len(Command) - 1)
+                LoopLabel = LoopText.Substring(0, LoopText.IndexOf("_"))
+                TimesToLoop = LoopText.Substring(LoopText.IndexOf("_") + 1, Len(LoopText) - LoopText.IndexOf("_") - 1)
+                frmCommands.txtInnerLoopTimesToLoop.Text = TimesToLoop
+                frmCommands.txtInnerLoopLineNumber.Text = LoopLabel
                 frmCommands.optInnerLoop.Checked = True
 
             Case "D"
@@ -736,10 +729,7 @@ End Function
         Dim Parameter2 As Short
         Dim value As Integer
         Dim i As Short
-        Dim Temp2 As Int32
-        Dim Temp3 As Int32
-        Dim Temp4 As Int32
-        Dim Temp5, PtrToLabel As Int32
+        Dim PtrToLabel As Int32
         Dim HoldWholeLabel As String = ""
         Dim ptr As Short
 
@@ -771,12 +761,9 @@ End Function
                         dsProgram.Tables("Program").Rows(i)(3) = "Base speed=" & GetParameter(dsProgram.Tables("Program").Rows(i)(2)) & " steps/sec"
                     Case "C"
 
-                        ' Visual Basic names are case-insensitive, so Temp here is the same Double
-                        ' as temp. For "C5120", Temp is 5, the interrupt is "5" and the label is
-                        ' "120".
-                        Temp = Len(dsProgram.Tables("Program").Rows(i)(2))
-                        If Temp > 2 Then
-                            dsProgram.Tables("Program").Rows(i)(3) = "Turning On Interrupt: " & Mid(GetParameter(dsProgram.Tables("Program").Rows(i)(2)), 1, 1) & " and Running To Label: " & Mid(GetParameter(dsProgram.Tables("Program").Rows(i)(2)), 2, Temp - 2)
+                        ' For "C5120", the interrupt is "5" and the label is "120".
+                        If Len(dsProgram.Tables("Program").Rows(i)(2)) > 2 Then
+                            dsProgram.Tables("Program").Rows(i)(3) = "Turning On Interrupt: " & Mid(GetParameter(dsProgram.Tables("Program").Rows(i)(2)), 1, 1) & " and Running To Label: " & Mid(GetParameter(dsProgram.Tables("Program").Rows(i)(2)), 2, Len(dsProgram.Tables("Program").Rows(i)(2)) - 2)
                         Else
                             dsProgram.Tables("Program").Rows(i)(3) = "Turning Off Interrupt:" & Mid(GetParameter(dsProgram.Tables("Program").Rows(i)(2)), 1, 1)
                         End If
@@ -787,9 +774,7 @@ End Function
 
                         If Mid(dsProgram.Tables("Program").Rows(i)(2), 2, 1) = "A" Then
 
-                            Dim lnth As Integer
-                            lnth = Len(dsProgram.Tables("Program").Rows(i)(2))
-                            value = Right(dsProgram.Tables("Program").Rows(i)(2), lnth - 4)
+                            value = Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4)
                             ' The raw value is shown as volts. For example, 512 × 0.0048828125 =
                             ' 2.5, which displays as "2.50V". The value starts after the fourth
                             ' character.
@@ -797,24 +782,19 @@ End Function
                             dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is equal to: " & Format(temp, "0.00") & "V Execute Next Line"
 
                         Else
-                            Temp3 = Len(dsProgram.Tables("Program").Rows(i)(2))
-                            dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is equal to " & Right(dsProgram.Tables("Program").Rows(i)(2), Temp3 - 4) & " execute next line."
+                            dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is equal to " & Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4) & " execute next line."
 
                         End If
 
                     Case "G"
                         If Mid(dsProgram.Tables("Program").Rows(i)(2), 2, 1) = "A" Then
 
-                            Dim lnth As Integer
-                            lnth = Len(dsProgram.Tables("Program").Rows(i)(2))
-                            value = Right(dsProgram.Tables("Program").Rows(i)(2), lnth - 4)
+                            value = Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4)
                             temp = value * 0.0048828125
                             dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is greater than: " & Format(temp, "0.00") & "V Execute Next Line"
                         Else
 
-                            Temp2 = Len(dsProgram.Tables("Program").Rows(i)(2))
-
-                            dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is greater than " & Right(dsProgram.Tables("Program").Rows(i)(2), Temp2 - 4) & " execute next line."
+                            dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is greater than " & Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4) & " execute next line."
                         End If
                     Case "H"
                         ' Only the last character decides: "0" means active high, and anything
@@ -828,15 +808,11 @@ End Function
                     Case "L"
                         If Mid(dsProgram.Tables("Program").Rows(i)(2), 2, 1) = "A" Then
 
-                            Dim lnth As Integer
-                            lnth = Len(dsProgram.Tables("Program").Rows(i)(2))
-                            value = Right(dsProgram.Tables("Program").Rows(i)(2), lnth - 4)
+                            value = Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4)
                             temp = value * 0.0048828125
                             dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is less than: " & Format(temp, "0.00") & "V Execute Next Line"
                         Else
-                            Temp5 = Len(dsProgram.Tables("Program").Rows(i)(2))
-
-                            dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is less than " & Right(dsProgram.Tables("Program").Rows(i)(2), Temp5 - 4) & " execute next line."
+                            dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is less than " & Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4) & " execute next line."
                         End If
 
                     Case "S"
@@ -858,9 +834,8 @@ End Function
                     Case "X"
                         dsProgram.Tables("Program").Rows(i)(3) = "Goto " & GetParameter(dsProgram.Tables("Program").Rows(i)(2))
                     Case "Z"
-                        Temp4 = Len(dsProgram.Tables("Program").Rows(i)(2))
-                        dsProgram.Tables("Program").Rows(i)(3) = "Load User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 2, 1) & " with " & Right(dsProgram.Tables("Program").Rows(i)(2), Temp4 - 2)
-                        Console.Write(Right(dsProgram.Tables("Program").Rows(i)(2), Temp4 - 2))
+                        dsProgram.Tables("Program").Rows(i)(3) = "Load User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 2, 1) & " with " & Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 2)
+                        Console.Write(Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 2))
                     Case "<"
 
                         ' The loop keeps the last underscore, and the count is the text after it.
@@ -994,19 +969,15 @@ End Function
         End Select
     End Function
 
-    Public Function GetParameter(ByRef CommandLetter As String) As String
-        Dim OuterCounter As String
-        OuterCounter = ""
-
+    Public Function GetParameter(ByRef Command As String) As String
         ' "OR" commands lose two characters and all others lose one. For example, "OR15" gives
         ' "15" and "W100" gives "100". An empty string makes Right get a negative length, which
         ' throws ArgumentException.
-        If Left(CommandLetter, 2) = "OR" Then
-            OuterCounter = Right(CommandLetter, Len(CommandLetter) - 2)
+        If Left(Command, 2) = "OR" Then
+            Return Right(Command, Len(Command) - 2)
         Else
-            OuterCounter = Right(CommandLetter, Len(CommandLetter) - 1)
+            Return Right(Command, Len(Command) - 1)
         End If
-        Return OuterCounter
     End Function
 
     ''' <summary>
@@ -1014,11 +985,11 @@ End Function
     ''' responsive, so other UI handlers can run during the wait.
     ''' </summary>
     Public Sub Pause(ByRef x As Single)
-        Dim EndTime As Single
-        EndTime = DateAndTime.Timer
+        Dim StartTime As Single
+        StartTime = DateAndTime.Timer
 
-        Do While DateAndTime.Timer - EndTime < x
-            If DateAndTime.Timer < EndTime - 1 Then EndTime -= 86400 ' Timer went back to 0 at midnight.
+        Do While DateAndTime.Timer - StartTime < x
+            If DateAndTime.Timer < StartTime - 1 Then StartTime -= 86400 ' Timer went back to 0 at midnight.
             System.Windows.Forms.Application.DoEvents()
         Loop
     End Sub
