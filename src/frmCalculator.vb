@@ -258,7 +258,7 @@ Public Class frmCalculator
         HasDecimal = False  ' Reset Has Decimal Status
     End Sub
 
-    Private Sub cmdCanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' Clear Entire Calculator Operations
         txtReadout.Text = Format(0, "0")   ' Reset Screen
         ' Clear Values
@@ -363,19 +363,19 @@ Public Class frmCalculator
 
         Dim Ind As Integer
         For Ind = 1 To lengthOfString
-            Dim charReel As Boolean = False
+            Dim charIsDigit As Boolean = False
             Dim digit As Integer = 0
             While (digit <= 9)
                 ' Str gives a nonnegative number a leading space, so Strings.Right keeps only the
                 ' digit character; the inner loop therefore accepts exactly "0" to "9".
                 If Mid(txtStepsPerRev.Text, Ind, 1) = Strings.Right(Str(digit), 1) Then
-                    charReel = True
+                    charIsDigit = True
                     Exit While
                 End If
                 digit = digit + 1
             End While
             ' A single non-digit anywhere clears the whole box, not just that character.
-            If Not charReel Then
+            If Not charIsDigit Then
                 txtStepsPerRev.Text = ""
             End If
         Next Ind

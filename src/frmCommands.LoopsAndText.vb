@@ -5,8 +5,6 @@ Partial Public Class frmCommands
     ''' KeyUp runs after the key has changed the text, so the new character is checked too.
     ''' </summary>
     Private Sub txtOuterLoopTimesToLoop_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOuterLoopTimesToLoop.KeyUp
-        Const iMinValue = 1
-        Const iMaxValue = 9
         Dim intLoop As Integer
         Dim blValidNumber As Boolean
         Dim iLoop1 As Integer
@@ -15,10 +13,9 @@ Partial Public Class frmCommands
         ' it again, so the box stays empty.
         intCurrentStringLength = Len(txtOuterLoopTimesToLoop.Text)
         ' Mid is 1-based, so characters are read from position 1.
-        For intLoop = iMinValue To intCurrentStringLength
+        For intLoop = 1 To intCurrentStringLength
             blValidNumber = False
-            ' 0 to 9 are the digits accepted, not the allowed loop count.
-            For iLoop1 = 0 To iMaxValue
+            For iLoop1 = 0 To 9
                 ' Str puts a leading space before a non-negative number, so Right takes just the
                 ' digit: Str(7) is " 7", giving "7".
                 If Mid(txtOuterLoopTimesToLoop.Text, intLoop, 1) = Microsoft.VisualBasic.Right(Str(iLoop1), 1) Then
@@ -62,16 +59,14 @@ Partial Public Class frmCommands
     ''' Same digit-only check as the outer loop count box.
     ''' </summary>
     Private Sub txtInnerLoopTimesToLoop_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtInnerLoopTimesToLoop.KeyUp
-        Const iMinValue = 1
-        Const iMaxValue = 9
         Dim intLoop As Integer
         Dim blValidNumber As Boolean
         Dim iLoop1 As Integer
         Dim intCurrentStringLength As Integer
         intCurrentStringLength = Len(txtInnerLoopTimesToLoop.Text)
-        For intLoop = iMinValue To intCurrentStringLength
+        For intLoop = 1 To intCurrentStringLength
             blValidNumber = False
-            For iLoop1 = 0 To iMaxValue
+            For iLoop1 = 0 To 9
                 If Mid(txtInnerLoopTimesToLoop.Text, intLoop, 1) = Microsoft.VisualBasic.Right(Str(iLoop1), 1) Then
                     blValidNumber = True
                     Exit For

@@ -19,16 +19,16 @@ Partial Public Class frmCommands
                 If optIfThenReg.Checked = True Then
                     ' Each box that holds "1" adds the weight of its bit, so input 1 is bit 0 with
                     ' value 1. Inputs 1 and 3 give 1 + 4 = 5, which sends "?5".
-                    Dim outputIntByte As Int16 = 0
-                    If txtInput1.Text = "1" Then outputIntByte += 1
-                    If txtInput2.Text = "1" Then outputIntByte += 2
-                    If txtInput3.Text = "1" Then outputIntByte += 4
-                    If txtInput4.Text = "1" Then outputIntByte += 8
-                    If txtInput5.Text = "1" Then outputIntByte += 16
-                    If txtInput6.Text = "1" Then outputIntByte += 32
-                    If txtInput7.Text = "1" Then outputIntByte += 64
-                    If txtInput8.Text = "1" Then outputIntByte += 128
-                    SMC_COMM.CommandToAdd = "?" & outputIntByte
+                    Dim inputIntByte As Int16 = 0
+                    If txtInput1.Text = "1" Then inputIntByte += 1
+                    If txtInput2.Text = "1" Then inputIntByte += 2
+                    If txtInput3.Text = "1" Then inputIntByte += 4
+                    If txtInput4.Text = "1" Then inputIntByte += 8
+                    If txtInput5.Text = "1" Then inputIntByte += 16
+                    If txtInput6.Text = "1" Then inputIntByte += 32
+                    If txtInput7.Text = "1" Then inputIntByte += 64
+                    If txtInput8.Text = "1" Then inputIntByte += 128
+                    SMC_COMM.CommandToAdd = "?" & inputIntByte
                     Me.Close()
                 ElseIf optIfThenBit.Checked = True Then
                     ' Int(Val(...)) drops any fraction, so "3.7" becomes input 3. Empty or
@@ -74,11 +74,9 @@ Partial Public Class frmCommands
                     ' Active Low sends "H1" and Active High sends "H0". With neither chosen,
                     ' CommandToAdd is not assigned before the dialog closes.
                     If cbPullUpDown.SelectedItem = ("Active Low") Then
-                        Dim activeLow As Int16 = 1
-                        SMC_COMM.CommandToAdd = "H" & activeLow
+                        SMC_COMM.CommandToAdd = "H1"
                     ElseIf cbPullUpDown.SelectedItem = ("Active High") Then
-                        Dim activeHigh As Int16 = 0
-                        SMC_COMM.CommandToAdd = "H" & activeHigh
+                        SMC_COMM.CommandToAdd = "H0"
                     End If
                     Me.Close()
                 Else
@@ -214,10 +212,10 @@ Partial Public Class frmCommands
                         SMC_COMM.CommandToAdd = ":2"
                         Me.Close()
                     ElseIf cbNumAngIn.SelectedItem.Equals("3 Analog / 5 Digital") Then
-                        SMC_COMM.CommandToAdd = ":" & 3
+                        SMC_COMM.CommandToAdd = ":3"
                         Me.Close()
                     ElseIf cbNumAngIn.SelectedItem.Equals("4 Analog / 4 Digital") Then
-                        SMC_COMM.CommandToAdd = ":" & 4
+                        SMC_COMM.CommandToAdd = ":4"
                         Me.Close()
                     Else
                         MsgBox("Pick an Input to Activiate", MsgBoxStyle.Exclamation)
@@ -244,23 +242,19 @@ Partial Public Class frmCommands
                         ' Integer rounds to the nearest whole count, with halves going to the even
                         ' count.
                         Dim onedec As Integer = (Val(tbAngGreaterValue.Text) / 0.0048828125)
-                        Dim onehex As String = onedec
-                        SMC_COMM.CommandToAdd = "GA1_" & onehex
+                        SMC_COMM.CommandToAdd = "GA1_" & onedec
                         Me.Close()
                     ElseIf cbInputAngGreater.SelectedItem.Equals("Input 2") Then
                         Dim twodec As Integer = (Val(tbAngGreaterValue.Text) / 0.0048828125)
-                        Dim twohex As String = twodec
-                        SMC_COMM.CommandToAdd = "GA2_" & twohex
+                        SMC_COMM.CommandToAdd = "GA2_" & twodec
                         Me.Close()
                     ElseIf cbInputAngGreater.SelectedItem.Equals("Input 3") Then
                         Dim threedec As Integer = (Val(tbAngGreaterValue.Text) / 0.0048828125)
-                        Dim threehex As String = threedec
-                        SMC_COMM.CommandToAdd = "GA3_" & threehex
+                        SMC_COMM.CommandToAdd = "GA3_" & threedec
                         Me.Close()
                     ElseIf cbInputAngGreater.SelectedItem.Equals("Input 4") Then
                         Dim fourdec As Integer = (Val(tbAngGreaterValue.Text) / 0.0048828125)
-                        Dim fourhex As String = fourdec
-                        SMC_COMM.CommandToAdd = "GA4_" & fourhex
+                        SMC_COMM.CommandToAdd = "GA4_" & fourdec
                         Me.Close()
                     End If
                 ElseIf rbAngEqual.Checked = True Then
@@ -278,23 +272,19 @@ Partial Public Class frmCommands
 
                     If cbInputAngEqual.SelectedItem.Equals("Input 1") Then
                         Dim onedec As Integer = (Val(tbAngEqualValue.Text) / 0.0048828125)
-                        Dim onehex As String = onedec
-                        SMC_COMM.CommandToAdd = "EA1_" & onehex
+                        SMC_COMM.CommandToAdd = "EA1_" & onedec
                         Me.Close()
                     ElseIf cbInputAngEqual.SelectedItem.Equals("Input 2") Then
                         Dim twodec As Integer = (Val(tbAngEqualValue.Text) / 0.0048828125)
-                        Dim twohex As String = twodec
-                        SMC_COMM.CommandToAdd = "EA2_" & twohex
+                        SMC_COMM.CommandToAdd = "EA2_" & twodec
                         Me.Close()
                     ElseIf cbInputAngEqual.SelectedItem.Equals("Input 3") Then
                         Dim threedec As Integer = (Val(tbAngEqualValue.Text) / 0.0048828125)
-                        Dim threehex As String = threedec
-                        SMC_COMM.CommandToAdd = "EA3_" & threehex
+                        SMC_COMM.CommandToAdd = "EA3_" & threedec
                         Me.Close()
                     ElseIf cbInputAngEqual.SelectedItem.Equals("Input 4") Then
                         Dim fourdec As Integer = (Val(tbAngEqualValue.Text) / 0.0048828125)
-                        Dim fourhex As String = fourdec
-                        SMC_COMM.CommandToAdd = "EA4_" & fourhex
+                        SMC_COMM.CommandToAdd = "EA4_" & fourdec
                         Me.Close()
                     End If
                 ElseIf rbAngLess.Checked = True Then
@@ -311,23 +301,19 @@ Partial Public Class frmCommands
 
                     If cbInputAngLess.SelectedItem.Equals("Input 1") Then
                         Dim onedec As Integer = (Val(tbAngLessValue.Text) / 0.0048828125)
-                        Dim onehex As String = onedec
-                        SMC_COMM.CommandToAdd = "LA1_" & onehex
+                        SMC_COMM.CommandToAdd = "LA1_" & onedec
                         Me.Close()
                     ElseIf cbInputAngLess.SelectedItem.Equals("Input 2") Then
                         Dim twodec As Integer = (Val(tbAngLessValue.Text) / 0.0048828125)
-                        Dim twohex As String = twodec
-                        SMC_COMM.CommandToAdd = "LA2_" & twohex
+                        SMC_COMM.CommandToAdd = "LA2_" & twodec
                         Me.Close()
                     ElseIf cbInputAngLess.SelectedItem.Equals("Input 3") Then
                         Dim threedec As Integer = (Val(tbAngLessValue.Text) / 0.0048828125)
-                        Dim threehex As String = threedec
-                        SMC_COMM.CommandToAdd = "LA3_" & threehex
+                        SMC_COMM.CommandToAdd = "LA3_" & threedec
                         Me.Close()
                     ElseIf cbInputAngLess.SelectedItem.Equals("Input 4") Then
                         Dim fourdec As Integer = (Val(tbAngLessValue.Text) / 0.0048828125)
-                        Dim fourhex As String = fourdec
-                        SMC_COMM.CommandToAdd = "LA4_" & fourhex
+                        SMC_COMM.CommandToAdd = "LA4_" & fourdec
                         Me.Close()
                     End If
                 ElseIf rbLoadUR1.Checked = True Then
@@ -423,8 +409,8 @@ Partial Public Class frmCommands
                     If Not cbURGreater.SelectedIndex = -1 And tbURGreater.Text.Length > 0 Then
                         ' Only integer text is taken. Text with letters, a decimal point or a value
                         ' beyond Int32 is out of range instead of giving 0.
-                        Dim URGearterVal As Integer
-                        If Integer.TryParse(tbURGreater.Text, URGearterVal) AndAlso URGearterVal >= 0 And URGearterVal <= 65535 Then
+                        Dim URGreaterVal As Integer
+                        If Integer.TryParse(tbURGreater.Text, URGreaterVal) AndAlso URGreaterVal >= 0 And URGreaterVal <= 65535 Then
                             ' In Visual Basic, + binds tighter than &, so 4 is added to the chosen
                             ' register number before it is joined. Choice 1 with value 100 gives
                             ' "GR5_100".

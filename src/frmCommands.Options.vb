@@ -640,8 +640,7 @@ Partial Public Class frmCommands
     End Sub
 
     Private Sub optGoto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optGoto.Click
-        Dim State As Boolean = sender.Checked
-        If State Then
+        If sender.Checked Then
             DisplayValues(False)
             lblStatusBar.Text = "Branch to label."
             txtGoto.Visible = True
@@ -662,8 +661,7 @@ Partial Public Class frmCommands
     End Sub
 
     Private Sub optLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLabel.Click
-        Dim State As Boolean = sender.Checked
-        If State Then
+        If sender.Checked Then
             DisplayValues(False)
             lblStatusBar.Text = "Enter in label."
             txtLabel.Visible = True
@@ -689,8 +687,7 @@ Partial Public Class frmCommands
     End Sub
 
     Private Sub optOuterLoop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optOuterLoop.Click
-        Dim State As Boolean = sender.Checked
-        If State Then
+        If sender.Checked Then
             DisplayValues(False)
             txtOuterLoopLineNumber.Visible = True
             txtOuterLoopTimesToLoop.Visible = True
