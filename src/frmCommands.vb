@@ -2,10 +2,6 @@
 Partial Public Class frmCommands
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' The control fields below start as Nothing and nothing else here assigns them, so any code
-    ''' that touches a control must run after InitializeComponent in this constructor.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -13,19 +9,11 @@ Partial Public Class frmCommands
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' The Finally makes sure the base form is still disposed even if disposing the component
-        ' container throws.
         Try
-            ' When disposing is False the call comes from finalization, where other managed
-            ' objects must not be touched, so the container is released only on an explicit
-            ' Dispose. AndAlso short-circuits, so a form with no container never dereferences
-            ' Nothing.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
-            ' The base call has to run last, after the components owned by this form are released,
-            ' so it sits in the Finally.
             MyBase.Dispose(disposing)
         End Try
     End Sub

@@ -35,16 +35,8 @@ Partial Public Class frmMain
     Friend WithEvents lblUR3 As System.Windows.Forms.Label
     Friend WithEvents lblUR2 As System.Windows.Forms.Label
 
-    ''' <summary>
-    ''' Dim at class level makes this field Private to the form. Unlike a local variable, it keeps
-    ''' its value between method calls. It starts at zero, and nothing in this class resets it, so
-    ''' any code that reuses it for a second pass must reset it first.
-    ''' </summary>
     Dim PrintNextRow As Integer
 
-    ''' <summary>
-    ''' DebuggerNonUserCode makes the debugger step over this constructor by default.
-    ''' </summary>
     <System.Diagnostics.DebuggerNonUserCode()> _
     Sub New()
         ' The Me.InitializeComponent call is required for Windows Forms designer support.
@@ -56,18 +48,11 @@ Partial Public Class frmMain
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Try/Finally makes sure the base class releases the window handle even if disposing the
-        ' components throws.
         Try
-            ' When disposing is False, the call comes from the finalizer, and other managed
-            ' objects may already be finalized, so they are left alone. The components container
-            ' can also be Nothing if the form has no components that needed one.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
-            ' This call must run on both paths, explicit disposal and finalization, so that the
-            ' native resources of the form are always released.
             MyBase.Dispose(disposing)
         End Try
     End Sub
