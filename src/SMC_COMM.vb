@@ -723,7 +723,7 @@ End Function
 
     Public Sub UpdateAddress()
         Dim ByteCount, TotalByteCount As Short
-        Dim temp As Double
+        Dim Volts As Double
         Dim InnerLoopCount, OuterLoopCount As Short
         Dim Parameter As Object
         Dim Parameter2 As Short
@@ -778,8 +778,8 @@ End Function
                             ' The raw value is shown as volts. For example, 512 × 0.0048828125 =
                             ' 2.5, which displays as "2.50V". The value starts after the fourth
                             ' character.
-                            temp = value * 0.0048828125
-                            dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is equal to: " & Format(temp, "0.00") & "V Execute Next Line"
+                            Volts = value * 0.0048828125
+                            dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is equal to: " & Format(Volts, "0.00") & "V Execute Next Line"
 
                         Else
                             dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is equal to " & Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4) & " execute next line."
@@ -790,8 +790,8 @@ End Function
                         If Mid(dsProgram.Tables("Program").Rows(i)(2), 2, 1) = "A" Then
 
                             value = Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4)
-                            temp = value * 0.0048828125
-                            dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is greater than: " & Format(temp, "0.00") & "V Execute Next Line"
+                            Volts = value * 0.0048828125
+                            dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is greater than: " & Format(Volts, "0.00") & "V Execute Next Line"
                         Else
 
                             dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is greater than " & Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4) & " execute next line."
@@ -809,8 +809,8 @@ End Function
                         If Mid(dsProgram.Tables("Program").Rows(i)(2), 2, 1) = "A" Then
 
                             value = Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4)
-                            temp = value * 0.0048828125
-                            dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is less than: " & Format(temp, "0.00") & "V Execute Next Line"
+                            Volts = value * 0.0048828125
+                            dsProgram.Tables("Program").Rows(i)(3) = "If Analog Input: " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is less than: " & Format(Volts, "0.00") & "V Execute Next Line"
                         Else
                             dsProgram.Tables("Program").Rows(i)(3) = "If User Register " & Mid(dsProgram.Tables("Program").Rows(i)(2), 3, 1) & " is less than " & Right(dsProgram.Tables("Program").Rows(i)(2), Len(dsProgram.Tables("Program").Rows(i)(2)) - 4) & " execute next line."
                         End If

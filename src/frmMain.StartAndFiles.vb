@@ -346,7 +346,7 @@ errhand:
     End Sub
 
     Private Sub PrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument.PrintPage
-        Dim TextFontSize As Integer = 20      'Determines spacing between "lines" in printout
+        Dim LineSpacing As Integer = 20      'Determines spacing between "lines" in printout
         Dim RowMovement As Integer = 17
         Dim CurrentY As Integer
         Dim CurrentX As Integer
@@ -367,10 +367,10 @@ errhand:
         e.Graphics.DrawString("Lanleto Automation PCLIO Program Listing - " & Today.ToString("MMM dd, yyyy") & ", " & TimeOfDay.ToString("hh:mm tt"), Font1, Brushes.Black, CurrentX, CurrentY)
         ' Header lines step 20 units. With a top margin of 25, the title is at 25, the file name
         ' at 45, the column labels at 85 and the first row at 102.
-        CurrentY = CurrentY + TextFontSize
+        CurrentY = CurrentY + LineSpacing
         e.Graphics.DrawString(ProgramName, Font1Italic, Brushes.Black, CurrentX, CurrentY)
-        CurrentY = CurrentY + TextFontSize
-        CurrentY = CurrentY + TextFontSize
+        CurrentY = CurrentY + LineSpacing
+        CurrentY = CurrentY + LineSpacing
 
         'Print * - Line, PCLIO Commands, Command, and Comments.  These are the fields in the Database as well.
         e.Graphics.DrawString("Line", Font2, Brushes.Black, CurrentX, CurrentY)

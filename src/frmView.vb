@@ -1,7 +1,7 @@
 Public Class frmView
     Private Sub frmView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim FinalString(1000), Response As String
-        Dim StartChar, L1, L2, i As Int16
+        Dim StartChar, LineCount, LineIndex, i As Int16
 
         frmMain.MouseHourglass()
 
@@ -13,7 +13,7 @@ Public Class frmView
         Pause(0.5)          'maybe unnecessary; I haven't checked, but maybe takes time to load program from memory???
         Response = ReceiveAscii()        'the controller also sends out a prompt (">")
 
-        L1 = 0
+        LineCount = 0
         StartChar = 1
         i = 1
         ' Stops at the first "Q" anywhere in the reply, so that Q and everything after it are
@@ -21,7 +21,7 @@ Public Class frmView
         Do Until StartChar > Len(Response) OrElse Mid(Response, StartChar, 1) = "Q"
             If Mid(Response, StartChar, 1) = vbCr Then
                 FinalString(i) = Mid(Response, 1, StartChar - 1)
-                L1 = L1 + 1
+                LineCount = LineCount + 1
                 Response = Mid(Response, StartChar + 1)
                 i += 1
                 ' Reset to 0 so the increment below restarts the scan at character 1 of the
@@ -31,9 +31,9 @@ Public Class frmView
             StartChar = StartChar + 1
         Loop
 
-        For L2 = 1 To L1
-            ListBox1.Items.Add(FinalString(L2))
-        Next L2
+        For LineIndex = 1 To LineCount
+            ListBox1.Items.Add(FinalString(LineIndex))
+        Next LineIndex
         ' Adds back the "Q" the loop dropped.
         ListBox1.Items.Add("Q")
 
